@@ -1,0 +1,50 @@
+Partial Class FrmCambios
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RbFrenosR As System.Windows.Forms.RadioButton
+    Friend WithEvents RbFrenosB As System.Windows.Forms.RadioButton
+    Friend WithEvents GpoAcumulador As System.Windows.Forms.GroupBox
+    Friend WithEvents RbAcumuladorM As System.Windows.Forms.RadioButton
+    Friend WithEvents RbAcumuladorR As System.Windows.Forms.RadioButton
+    Friend WithEvents RbAcumuladorB As System.Windows.Forms.RadioButton
+    Friend WithEvents GpoRines As System.Windows.Forms.GroupBox
+    Friend WithEvents RbRinesM As System.Windows.Forms.RadioButton
+    Friend WithEvents RbRinesR As System.Windows.Forms.RadioButton
+    Friend WithEvents RbRinesB As System.Windows.Forms.RadioButton
+    Friend WithEvents GpoSistElec As System.Windows.Forms.GroupBox
+    Friend WithEvents RbSistElectM As System.Windows.Forms.RadioButton
+    Friend WithEvents RbSistElectR As System.Windows.Forms.RadioButton
+    Friend WithEvents RbSistElectB As System.Windows.Forms.RadioButton
+    Friend WithEvents GpoSuspAmort As System.Windows.Forms.GroupBox
+    Friend WithEvents RbSuspAmortM As System.Windows.Forms.RadioButton
+    Friend WithEvents RbSuspAmortR As System.Windows.Forms.RadioButton
+    Friend WithEvents RbSuspAmortB As System.Windows.Forms.RadioButton
+    Friend WithEvents GpoMotor As System.Windows.Forms.GroupBox
+    Friend WithEvents RbMotorM As System.Windows.Forms.RadioButton
+    Friend WithEvents RbMotorR As System.Windows.Forms.RadioButton
+    Friend WithEvents RbMotorB As System.Windows.Forms.RadioButton
+    Friend WithEvents GpoResguardo As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtEquipadoCon As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHerramientas As System.Windows.Forms.TextBox
+    Friend WithEvents TxtVestiduras As System.Windows.Forms.TextBox
+    Friend WithEvents TxtManijas As System.Windows.Forms.TextBox
+    Friend WithEvents TxtCarrocerias As System.Windows.Forms.TextBox
+    Friend WithEvents TxtVidrios As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents GpBoxCedulaAlta As System.Windows.Forms.GroupBox
+    Friend WithEvents DtFechaCedula As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtCedula As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtDependencia As System.Windows.Forms.TextBox
+    Friend WithEvents ChkTipoCedula As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnAtras As System.Windows.Forms.Button
+    Friend WithEvents MnuImprimir As System.Windows.Forms.MenuItem
+    Friend WithEvents MnuArchivo As System.Windows.Forms.MenuItem
+End Class
