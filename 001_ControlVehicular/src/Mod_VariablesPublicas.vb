@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports System.Data.OleDb
 
-Public Module Mod_VariablesPublicas
+Module Mod_VariablesPublicas
 
     Public Login As String
     Public Sesion As Integer
