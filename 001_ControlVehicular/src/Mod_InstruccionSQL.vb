@@ -203,7 +203,7 @@ Module Mod_InstruccionSQL
             ' Opens a session row with HoraInicial. HoraFinal is filled later by
             ' Actualiza_Bitacora for the same Usuario and IdSesion.
             Instruccion_SQL = "Insert Into Tbl_BitacoraMovimiento(Usuario,IdSesion,FechaMov,HoraInicial) " & _
-                               " Values('" & Texto_SQL(Usuario) & "'," & Sesion & ",# " & Format(Fecha.Date, "MM/dd/yyyy") & " #,# " & Format(Hora, "hh:mm:ss") & " #)"
+                               " Values('" & Texto_SQL(Usuario) & "'," & Sesion & ",# " & Format(Fecha.Date, "MM/dd/yyyy") & " #,# " & Format(Hora, "HH:mm:ss") & " #)"
 
             Bitacora_Movimiento = Instruccion_SQL
         Catch Error_al_Insertar As ApplicationException
@@ -218,7 +218,7 @@ Module Mod_InstruccionSQL
             ' Detail rows share Usuario and IdSesion with Bitacora_Movimiento. Each row stores
             ' only a time, because the date lives on the session row.
             Instruccion_SQL = "Insert Into Tbl_DetalleBitacora(Usuario,IdSesion,HoraMov,DescripcionMov) " & _
-                               " Values('" & Texto_SQL(Usuario) & "'," & Sesion & ", # " & Format(Hora, "hh:mm:ss") & " #,'" & Texto_SQL(Descripcion) & "')"
+                               " Values('" & Texto_SQL(Usuario) & "'," & Sesion & ", # " & Format(Hora, "HH:mm:ss") & " #,'" & Texto_SQL(Descripcion) & "')"
 
             Bitacora_Detalle = Instruccion_SQL
         Catch Error_al_Insertar As ApplicationException
@@ -244,7 +244,7 @@ Module Mod_InstruccionSQL
         Try
             ' Matches on the user and session pair, so every row for that pair gets the same end
             ' time.
-            Instruccion_SQL = "Update Tbl_BitacoraMovimiento Set HoraFinal=# " & Format(Hora, "hh:mm:ss") & " # Where Usuario='" & Texto_SQL(Usuario) & _
+            Instruccion_SQL = "Update Tbl_BitacoraMovimiento Set HoraFinal=# " & Format(Hora, "HH:mm:ss") & " # Where Usuario='" & Texto_SQL(Usuario) & _
                               "' And IdSesion=" & Sesion & ""
             Actualiza_Bitacora = Instruccion_SQL
         Catch Error_al_Insertar As ApplicationException

@@ -122,4 +122,17 @@ Module Mod_Usuarios
             MsgBox(Ex.ToString)
         End Try
     End Function
+
+    ' Habilita cada opcion del menu cuya clave (los indices del menu unidos) esta en Permisos
+    Public Sub HabilitaOpciones(ByVal Forma As FrmMdiPrincipal, ByVal Permisos As String)
+        For Each Mi As MenuItem In Forma.MenuP.MenuItems
+            Mi.Enabled = InStr(Permisos & "", "," & Mi.Index & ",") > 0
+            For Each Mi2 As MenuItem In Mi.MenuItems
+                If Mi2.Text <> "-" Then Mi2.Enabled = InStr(Permisos & "", "," & Mi.Index & Mi2.Index & ",") > 0
+                For Each Mi3 As MenuItem In Mi2.MenuItems
+                    If Mi3.Text <> "-" Then Mi3.Enabled = InStr(Permisos & "", "," & Mi.Index & Mi2.Index & Mi3.Index & ",") > 0
+                Next
+            Next
+        Next
+    End Sub
 End Module
