@@ -1,0 +1,50 @@
+<TestFixture>
+Public Class PruebasAcceso
+
+    <SetUp>
+    Public Sub Inicia()
+        NuevaBase()
+        Login = Nothing
+        Sesion = 0
+    End Sub
+
+    <Test>
+    Public Sub ElAdministradorEntraYLaVentanaPrincipalMuestraSusDatosYPermisos()
+        Dialogos("FrmAcceso") = Sub(F As Form)
+                                    Dim Acceso As FrmAcceso = F
+                                    Acceso.TxtUsuario.Text = "ADMIN"
+                                    Acceso.TxtPassword.Text = "ADMIN"
+                                    Clic(Acceso, "BtnAceptar_Click")
+                                End Sub
+        Dim Principal As New FrmMdiPrincipal
+        Invoca(Principal, "FrmMdiPrincipal_Load", Principal, EventArgs.Empty)
+
+        Assert.AreEqual("ADMIN", Login)
+        Assert.AreEqual(1, Sesion)
+        Assert.AreEqual(1, Valor("Select Count(*) From Tbl_BitacoraMovimiento Where Usuario='ADMIN' And IdSesion=1"))
+        Assert.AreEqual(Valor("Select NombreUsuario From Cat_Usuarios Where Usuario='ADMIN'"), Principal.PanelUsuario.Text)
+        Assert.IsTrue(Principal.MnuCrearCedulas.Enabled)
+        Assert.IsTrue(Principal.MnuConfiguarEncabezado.Enabled)
+
+        ' Con permisos parciales solo sus opciones quedan habilitadas
+        HabilitaOpciones(Principal, ",0,00,000,")
+        Assert.IsTrue(Principal.MnuCrearCedulas.Enabled)
+        Assert.IsFalse(Principal.MnuCaptura.Enabled)
+        Assert.IsFalse(Principal.MnuUtilerias.Enabled)
+    End Sub
+
+    <Test>
+    Public Sub UnaContrasenaEquivocadaOUnUsuarioVacioNoEntran()
+        Dim Acceso As New FrmAcceso
+        Acceso.TxtUsuario.Text = "ADMIN"
+        Acceso.TxtPassword.Text = "otra"
+        Clic(Acceso, "BtnAceptar_Click")
+        Acceso.TxtUsuario.Text = ""
+        Clic(Acceso, "BtnAceptar_Click")
+
+        Assert.IsNull(Login)
+        Assert.AreEqual({"Usted no es un Usuario Permitido", "Escriba el Nombre de Usuario"}, Mensajes.ToArray())
+        Assert.AreEqual(0, Valor("Select Count(*) From Tbl_BitacoraMovimiento"))
+    End Sub
+
+End Class
