@@ -5,7 +5,7 @@ Partial Public Class FrmValesGasolina
     Private Sub BtnAgregarVales_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAgregarVales.Click
         Dim lnCosto As Double
         If CmbNoFactura.Text = "" Then
-            MessageBox.Show("¡ El No. de Factura es INVALIDO !", "Mensaje", 0, 48)
+            MessageBox.Show("¡ El No. de Factura es INVALIDO !", "Mensaje", 0, MessageBoxIcon.Exclamation)
             CmbNoFactura.Focus()
             Exit Sub
         End If
@@ -15,7 +15,7 @@ Partial Public Class FrmValesGasolina
         ' remaining amount before the row is accepted.
         lnCosto = Val(TxtValor_Vale.Text) * Val(TxtNo_Vales.Text)
         If lnCosto > TxtMontoDisponible.Text Then
-            MessageBox.Show("El monto Total de todos los Vales es mayor que lo disponible en la Factura", "Mensaje", 0, 48)
+            MessageBox.Show("El monto Total de todos los Vales es mayor que lo disponible en la Factura", "Mensaje", 0, MessageBoxIcon.Exclamation)
             TxtValor_Vale.Focus()
             Exit Sub
         End If
@@ -79,7 +79,7 @@ Partial Public Class FrmValesGasolina
                 ' so the catch serves as the no-selection check.
                 lnNumeroRegistro = LvwVales.SelectedIndices(0)
             Catch ex As ArgumentOutOfRangeException
-                MessageBox.Show("¡ Seleccione un elemento !", "Mensaje", 0, 64)
+                MessageBox.Show("¡ Seleccione un elemento !", "Mensaje", 0, MessageBoxIcon.Information)
                 Exit Sub
             End Try
             ' Only vouchers of the active invoice can be removed, because the refunded cost goes
@@ -87,7 +87,7 @@ Partial Public Class FrmValesGasolina
             If pnId_Factura <> LvwVales.Items(lnNumeroRegistro).SubItems(5).Text Then
                 MessageBox.Show("¡ El Id de factura del vale a eliminar No" & _
                 Chr(13) & _
-                "   corresponde al de la factura activa !", "Mensaje", 0, 16)
+                "   corresponde al de la factura activa !", "Mensaje", 0, MessageBoxIcon.Error)
                 Exit Sub
             End If
             lnM = Convert.ToDouble(LvwVales.Items(lnNumeroRegistro).SubItems(4).Text)
@@ -208,7 +208,7 @@ Partial Public Class FrmValesGasolina
             If Not Graba_ValesGasolina(lsSqlvales, lsSqlUpdate, lsSqlDetalle) Then Exit Sub
         Next lnCantidad
 
-        MessageBox.Show("¡ Los vales se guardaron correctamente !", "Mensaje", 0, 64)
+        MessageBox.Show("¡ Los vales se guardaron correctamente !", "Mensaje", 0, MessageBoxIcon.Information)
         ImprimirReportes(0, lnFolioRecibo, "", "", "", "")
 
     End Sub
@@ -294,7 +294,7 @@ Partial Public Class FrmValesGasolina
         ' The last subfolio written is handed back so Grabar_Click can select it in the grid.
         lnSubfolio = lnSubfolioVale
 
-        MessageBox.Show("¡ Los vales se guardaron correctamente !", "Mensaje", 0, 64)
+        MessageBox.Show("¡ Los vales se guardaron correctamente !", "Mensaje", 0, MessageBoxIcon.Information)
     End Sub
 
     ''' <summary>
@@ -303,15 +303,15 @@ Partial Public Class FrmValesGasolina
     Private Function ValidarControles()
         Dim lbValidar As Boolean = True
         If LvwVales.Items.Count = 0 Then
-            MessageBox.Show("¡ No existen vales para registrar !", "Mensaje", 0, 48)
+            MessageBox.Show("¡ No existen vales para registrar !", "Mensaje", 0, MessageBoxIcon.Exclamation)
             TxtFolio_Inicial.Focus()
             lbValidar = False
         ElseIf TxtUso.Text = "" Then
-            MessageBox.Show("¡ Escriba el uso del vale !", "Mensaje", 0, 48)
+            MessageBox.Show("¡ Escriba el uso del vale !", "Mensaje", 0, MessageBoxIcon.Exclamation)
             TxtUso.Focus()
             lbValidar = False
         ElseIf TxtRecibio.Text = "" Then
-            MessageBox.Show("¡ Escriba el nombre de quien recibe el vale !", "Mensaje", 0, 48)
+            MessageBox.Show("¡ Escriba el nombre de quien recibe el vale !", "Mensaje", 0, MessageBoxIcon.Exclamation)
             TxtRecibio.Focus()
             lbValidar = False
 
