@@ -26,9 +26,9 @@ Public Class FrmBuscarVehiculo
 
         LlenarlistViewVehiculos(Me.lvwVehiculos, "SELECT " _
                             & "a.No_Economico, " _
-                            & "b.Descripcion_Tipo,a.Modelo, " _
+                            & "c.Descripcion_Mar,a.Modelo, " _
                             & "a.Serie, " _
-                            & "c.Descripcion_Mar " _
+                            & "b.Descripcion_Tipo " _
                             & " FROM (Tbl_Vehiculos a LEFT JOIN Cat_VehTipo  b " _
                             & "ON a.Cve_Tipo = b.Cve_Tipo) LEFT JOIN Cat_VehMarca c ON a.Cve_Marca = c.Cve_Marca")
 

@@ -4,10 +4,11 @@ Imports System.Data.OleDb
 
 Partial Module Mod_LecturasBD
 
-    ' Primer valor de la consulta (DBNull o Nothing si no hay)
-    Public Function Obtiene_Valor(ByVal Sql As String) As Object
+    ' Primer valor de la consulta (DBNull o Nothing si no hay); los valores van a sus ? en orden
+    Public Function Obtiene_Valor(ByVal Sql As String, ByVal ParamArray Valores() As Object) As Object
         Dim Conexion As New OleDbConnection(Conectar)
         Dim Comando As New OleDbCommand(Sql, Conexion)
+        For Each Valor As Object In Valores : Comando.Parameters.AddWithValue("?", Valor) : Next
         Try
             Conexion.Open()
             Obtiene_Valor = Comando.ExecuteScalar()
@@ -19,9 +20,10 @@ Partial Module Mod_LecturasBD
     End Function
 
     ' Llena la lista con el resultado de la consulta, una columna por subelemento
-    Public Sub Llenar_Lista(ByVal Lista As ListView, ByVal Sql As String)
+    Public Sub Llenar_Lista(ByVal Lista As ListView, ByVal Sql As String, ByVal ParamArray Valores() As Object)
         Dim Conexion As New OleDbConnection(Conectar)
         Dim Comando As New OleDbCommand(Sql, Conexion)
+        For Each Valor As Object In Valores : Comando.Parameters.AddWithValue("?", Valor) : Next
         Dim Lector As OleDbDataReader
         Dim Elemento As ListViewItem
         Lista.View = View.Details
