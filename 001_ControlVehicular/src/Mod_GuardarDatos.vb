@@ -31,4 +31,8 @@ Partial Module Mod_GuardarDatos
         End Try
     End Function
 
+    Public Function ActualizarEncabezado(ByVal Sql As String, ByVal Bitacora As String) As Boolean
+        ActualizarEncabezado = Ejecuta_Transaccion(Sql, Bitacora)
+    End Function
+
 End Module

@@ -18,6 +18,15 @@ Partial Module Mod_LecturasBD
         End Try
     End Function
 
+    ' Titulos del encabezado de los reportes
+    Public Function GetTitulo1() As String
+        GetTitulo1 = Obtiene_Valor("Select TituloUnidad From Cat_Encabezado") & ""
+    End Function
+
+    Public Function GetTitulo2() As String
+        GetTitulo2 = Obtiene_Valor("Select TituloArea From Cat_Encabezado") & ""
+    End Function
+
     ' Llena la lista con el resultado de la consulta, una columna por subelemento
     Public Sub Llenar_Lista(ByVal Lista As ListView, ByVal Sql As String)
         Dim Conexion As New OleDbConnection(Conectar)
