@@ -4,8 +4,17 @@ Imports System.Data.OleDb
 
 Partial Module Mod_GuardarDatos
 
-    ' Ejecuta las instrucciones en el orden dado dentro de una transaccion; las vacias se omiten
-    Public Function Ejecuta_Transaccion(ByVal ParamArray Instrucciones() As String) As Boolean
+    ' Instruccion SQL con sus valores como parametros ?
+    Public Function Instruccion(ByVal Sql As String, ByVal ParamArray Valores() As Object) As OleDbCommand
+        Instruccion = New OleDbCommand(Sql)
+        For Each Valor As Object In Valores
+            Instruccion.Parameters.Add(New OleDbParameter("?", Valor))
+        Next
+    End Function
+
+    ' Ejecuta las instrucciones (texto SQL u OleDbCommand) en el orden dado dentro de una transaccion;
+    ' las vacias se omiten
+    Public Function Ejecuta_Transaccion(ByVal ParamArray Instrucciones() As Object) As Boolean
         Dim Conexion As New OleDbConnection(Conectar)
         Dim Comando As OleDbCommand
         Dim Transaccion As OleDbTransaction
@@ -14,8 +23,12 @@ Partial Module Mod_GuardarDatos
             Transaccion = Conexion.BeginTransaction
             Comando = Conexion.CreateCommand
             Comando.Transaction = Transaccion
-            For Each Sql As String In Instrucciones
-                If Not String.IsNullOrEmpty(Sql) Then
+            For Each Sql As Object In Instrucciones
+                If TypeOf Sql Is OleDbCommand Then
+                    Sql.Connection = Conexion
+                    Sql.Transaction = Transaccion
+                    Sql.ExecuteNonQuery()
+                ElseIf Not String.IsNullOrEmpty(Sql) Then
                     Comando.CommandText = Sql
                     Comando.ExecuteNonQuery()
                 End If

@@ -1,21 +1,11 @@
 Option Strict Off
 Option Explicit On
-Imports System.Data.OleDb
 
 Partial Module Mod_LecturasBD
 
     ' Clave del permiso de la opcion del menu con esa descripcion ("" si no tiene)
     Public Function TraeCve_Permiso(ByVal Descripcion As String) As String
-        Dim Cn As New OleDbConnection(Conectar)
-        Dim Cmd As New OleDbCommand("Select Cve_Permiso From Cat_Permisos Where Descripcion_Permiso=?", Cn)
-        Cmd.Parameters.Add(New OleDbParameter("@Descripcion", Descripcion & ""))
-        Try
-            Cn.Open()
-            TraeCve_Permiso = Cmd.ExecuteScalar() & ""
-            Cn.Close()
-        Catch Er As OleDbException
-            MsgBox(Er.ToString)
-        End Try
+        TraeCve_Permiso = Obtiene_Valor("Select Cve_Permiso From Cat_Permisos Where Descripcion_Permiso=?", Descripcion) & ""
     End Function
 
     Public Sub LlenarListaPersonal(ByVal Lista As ListView)

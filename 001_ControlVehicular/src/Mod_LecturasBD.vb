@@ -4,10 +4,11 @@ Imports System.Data.OleDb
 
 Partial Module Mod_LecturasBD
 
-    ' Primer valor de la consulta (DBNull o Nothing si no hay)
-    Public Function Obtiene_Valor(ByVal Sql As String) As Object
+    ' Primer valor de la consulta, con sus valores como parametros ? (DBNull o Nothing si no hay)
+    Public Function Obtiene_Valor(ByVal Sql As String, ByVal ParamArray Valores() As Object) As Object
         Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand(Sql, Conexion)
+        Dim Comando As OleDbCommand = Instruccion(Sql, Valores)
+        Comando.Connection = Conexion
         Try
             Conexion.Open()
             Obtiene_Valor = Comando.ExecuteScalar()
