@@ -4,11 +4,11 @@ Imports System.Data.OleDb
 
 Partial Module Mod_LecturasBD
 
-    ' Primer valor de la consulta (DBNull o Nothing si no hay); los valores van a sus ? en orden
+    ' Primer valor de la consulta, con sus valores como parametros ? (DBNull o Nothing si no hay)
     Public Function Obtiene_Valor(ByVal Sql As String, ByVal ParamArray Valores() As Object) As Object
         Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand(Sql, Conexion)
-        For Each Valor As Object In Valores : Comando.Parameters.AddWithValue("?", Valor) : Next
+        Dim Comando As OleDbCommand = Instruccion(Sql, Valores)
+        Comando.Connection = Conexion
         Try
             Conexion.Open()
             Obtiene_Valor = Comando.ExecuteScalar()
@@ -19,11 +19,20 @@ Partial Module Mod_LecturasBD
         End Try
     End Function
 
-    ' Llena la lista con el resultado de la consulta, una columna por subelemento
+    ' Titulos del encabezado de los reportes
+    Public Function GetTitulo1() As String
+        GetTitulo1 = Obtiene_Valor("Select TituloUnidad From Cat_Encabezado") & ""
+    End Function
+
+    Public Function GetTitulo2() As String
+        GetTitulo2 = Obtiene_Valor("Select TituloArea From Cat_Encabezado") & ""
+    End Function
+
+    ' Llena la lista con el resultado de la consulta (valores como parametros ?), una columna por subelemento
     Public Sub Llenar_Lista(ByVal Lista As ListView, ByVal Sql As String, ByVal ParamArray Valores() As Object)
         Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand(Sql, Conexion)
-        For Each Valor As Object In Valores : Comando.Parameters.AddWithValue("?", Valor) : Next
+        Dim Comando As OleDbCommand = Instruccion(Sql, Valores)
+        Comando.Connection = Conexion
         Dim Lector As OleDbDataReader
         Dim Elemento As ListViewItem
         Lista.View = View.Details
