@@ -114,6 +114,10 @@ Namespace Global.System.Data.OleDb
         Public Sub New()
         End Sub
 
+        Public Sub New(ByVal cmdText As String)
+            CommandText = cmdText
+        End Sub
+
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             CommandText = cmdText
             Me.Connection = connection
@@ -216,6 +220,18 @@ Namespace Global.System.Data.OleDb
                 Dim i As Integer = Lector.GetOrdinal(name)
                 If i < 0 Then Throw New IndexOutOfRangeException(name)
                 Return Valor(i)
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal i As Integer) As Object
+            Get
+                Return Valor(i)
+            End Get
+        End Property
+
+        Public ReadOnly Property FieldCount() As Integer
+            Get
+                Return Lector.FieldCount
             End Get
         End Property
 

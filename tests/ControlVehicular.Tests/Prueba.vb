@@ -35,17 +35,11 @@ Public Module Prueba
     End Function
 
     Public Function Valor(ByVal Sql As String) As Object
-        Using Cn As New OleDbConnection(Conectar)
-            Cn.Open()
-            Return New OleDbCommand(Sql, Cn).ExecuteScalar()
-        End Using
+        Return Obtiene_Valor(Sql)
     End Function
 
     Public Sub Ejecuta(ByVal Sql As String)
-        Using Cn As New OleDbConnection(Conectar)
-            Cn.Open()
-            Call New OleDbCommand(Sql, Cn).ExecuteNonQuery()
-        End Using
+        Assert.IsTrue(Ejecuta_Transaccion(Sql), Sql)
     End Sub
 
     ' Llama un metodo (publico o privado) de la forma, como lo hace su evento

@@ -9,7 +9,7 @@ Public Class PruebasUsuarios
     <Test>
     Public Sub UnaCuentaNuevaGuardaSusPermisosYSoloVeEsosMenus()
         Dim F As New FrmControlUsuarios
-        Invoca(F, "FrmControlUsuarios_Load", F, EventArgs.Empty)
+        F.Show()
         Clic(F, "Agregar_Click")
         F.TxtUsuario.Text = "PEREZ"
         F.TxtClave.Text = "clave1"
@@ -58,7 +58,7 @@ Public Class PruebasUsuarios
     <Test>
     Public Sub ElCambioDeAreaDeUnEmpleadoMueveSusVehiculosYSuBajaLoQuitaDeLaLista()
         Dim F As New FrmCatalogos
-        Invoca(F, "FrmCatalogos_Load", F, EventArgs.Empty)
+        F.Show()
         Clic(F, "BtnAgregar_Click")
         F.TxtIdEmpleado.Text = "77"
         F.TxtNombre.Text = "ANA"
@@ -69,7 +69,7 @@ Public Class PruebasUsuarios
         F.CmbAreas.SelectedIndex = 0
         Clic(F, "BtnGrabar_Click")
         Assert.AreEqual("Empleado Registrado Correctamente", Mensajes(0))
-        Ejecuta("Insert Into Tbl_Vehiculos(No_Economico,Cve_Area) Values('V1','" & F.CmbAreas.SelectedValue & "')")
+        Ejecuta("Insert Into Tbl_Vehiculos(No_Economico,Cve_Area) Values('V1','000120000000000')")
         Ejecuta("Insert Into Tbl_Resguardo(No_Economico,Id_Empleado,Status) Values('V1',77,'A')")
 
         Dim Fila As ListViewItem = F.ListaPersonal.FindItemWithText("77")
@@ -77,7 +77,7 @@ Public Class PruebasUsuarios
         Clic(F, "BtnModificar_Click")
         F.CmbAreas.SelectedIndex = 1
         Clic(F, "BtnGrabar_Click")
-        Assert.AreEqual(F.CmbAreas.Items(1)("Cve_Area"), Valor("Select Cve_Area From Tbl_Vehiculos Where No_Economico='V1'"))
+        Assert.AreEqual(F.CmbAreas.Items(1)("Cve_Area"), Valor("Select Cve_Area From Tbl_Vehiculos Where No_Economico='V1'"), String.Join("|", Mensajes))
 
         Respuesta = DialogResult.Yes
         F.ListaPersonal.FindItemWithText("77").Selected = True
@@ -90,9 +90,7 @@ Public Class PruebasUsuarios
     Public Sub ElArchivoDeCatalogosReemplazaLosCatalogosYUnoCortoSeRechaza()
         Dim Datos As New DataSet("Catalogos")
         For Each Tabla As String In {"Cat_VehMarca", "Cat_VehLinea", "Cat_VehTipo", "Cat_VehClase", "Cat_VehPuertas", "Cat_TipoBaja", "Cat_VehCapacidad", "Cat_Dependencias", "Cat_VehCilindros", "Cat_Proveedores", "Cat_StatusCedula"}
-            Using Cn As New OleDbConnection(Conectar)
-                Call New OleDbDataAdapter("Select * From " & Tabla, Cn).Fill(Datos, Tabla)
-            End Using
+            Call New Mono.Data.Sqlite.SqliteDataAdapter("Select * From " & Tabla, "Data Source=" & sRuta & sBase).Fill(Datos, Tabla)
         Next
         Datos.Tables("Cat_VehMarca").Rows.Add(99, "MARCA NUEVA")
         Dim Archivo As String = sRuta & "catalogos.xml"
