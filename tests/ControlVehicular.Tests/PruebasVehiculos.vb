@@ -21,6 +21,7 @@ Public Class PruebasVehiculos
     ' FrmSeleccionCambios con la cedula elegida y sus vehiculos listados
     Private Function SeleccionCambios() As FrmSeleccionCambios
         Dim Forma As New FrmSeleccionCambios
+        Forma.Show()
         Forma.ListViewCedula.Items(0).Selected = True
         Clic(Forma, "ListViewCedula_Click")
         Return Forma
@@ -38,7 +39,8 @@ Public Class PruebasVehiculos
                                      Vistos = {Cambios.MnuGuardar.Enabled, Cambios.TxtCedula.Text, Cambios.TxtSerie.Text, Cambios.CmbLinea.SelectedValue, Cambios.CmbEmpleado.SelectedValue, Cambios.TxtUbicacion.Text, Cambios.RbSuspAmortR.Checked, Cambios.psTipMov}
                                      Cambios.TxtPlacas.Text = "XYZ-999"
                                      Cambios.RbMotorM.Checked = True
-                                     Clic(Cambios, "MnuGuardar_Click")
+                                     ' Guarda despues del tick del reloj, que asi cierra el mensaje que sale
+                                     F.BeginInvoke(Sub() Clic(Cambios, "MnuGuardar_Click"))
                                  End Sub
         Forma.ListViewVehiculo.Items(0).Selected = True
         Clic(Forma, "CmdModificar_Click")
@@ -75,7 +77,7 @@ Public Class PruebasVehiculos
         Ejecuta("Update Tbl_Vehiculos Set TipMov='A'")
         AgregaVehiculo("00012080002", "SERIE2")
         Dim Forma As New FrmListaVehiculos
-        Invoca(Forma, "FrmListaVehiculos_Load", Forma, EventArgs.Empty)
+        Forma.Show()
         Assert.AreEqual(2, Forma.ListviewVehiculos.Items.Count)
         Forma.CmbTipMov.SelectedValue = "A"
         Clic(Forma, "CmbTipMov_SelectionChangeCommitted")
@@ -96,6 +98,7 @@ Public Class PruebasVehiculos
     <Test>
     Public Sub ModificarNoDePlacaGuardaPlacasYLoQueVaAPatrimonio()
         Dim Forma As New FrmListaVehiculos
+        Forma.Show()
         Dim Estado As String = Nothing
         Dialogos("FrmModificarNoPlaca") = Sub(F As Form)
                                               Dim Placa As FrmModificarNoPlaca = F
@@ -103,7 +106,7 @@ Public Class PruebasVehiculos
                                               Placa.TxtPlacas.Text = "NVA-001"
                                               Placa.TxtObservaciones.Text = ""
                                               Placa.CmbEdoFisico.Text = "REGULAR"
-                                              Clic(Placa, "CmdAceptar_Click")
+                                              F.BeginInvoke(Sub() Clic(Placa, "CmdAceptar_Click"))
                                           End Sub
         Forma.ListviewVehiculos.Items(0).Selected = True
         Clic(Forma, "BtnModificar_Click")
@@ -123,7 +126,7 @@ Public Class PruebasVehiculos
                                           End Sub
         Dialogos("FrmCambios") = Consulta
         Dim Consultas As New FrmConsultas
-        Invoca(Consultas, "FrmConsultas_Load", Consultas, EventArgs.Empty)
+        Consultas.Show()
         Consultas.CmbEjercicio.Text = "2008"
         Assert.AreEqual(Cedula, Consultas.LvwCedula.Items(0).Text)
         Assert.AreEqual(Economico, Consultas.LvwVehiculos.Items(0).Text)
@@ -131,6 +134,7 @@ Public Class PruebasVehiculos
         Clic(Consultas, "CmdDatos_Click")
 
         Dim Lista As New FrmListaVehiculos
+        Lista.Show()
         Lista.ListviewVehiculos.Items(0).Selected = True
         Dialogos("FrmCambios") = Consulta
         Clic(Lista, "CmdDatos_Click")
