@@ -59,9 +59,10 @@ Public Class FrmModificarNoPlaca
         ' passed together.
         If Graba_VehiculoAct(sqlinst, sqlActual, sqlSeg) Then
             MessageBox.Show("Actualización del Vehículo con No. Económico : " & TxtEconomico.Text & Chr(13) & "RECUERDE!... ESTA ACTUALIZACION DEBE ENVIARSE A LA DIRECCION DE PATRIMONIO VIA INTERNET, MEDIANTE SISTEMA", "FALTA COMPLETAR PROCESO", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ' pbAceptar tells the caller the save succeeded; Hide keeps the form for it to read.
+            ' pbAceptar tells the caller the save succeeded. Close keeps the modal form for it to read
+            ' (Hide after the message above leaves the caller disabled under Mono).
             pbAceptar = True
-            Me.Hide()
+            Me.Close()
         Else
             MessageBox.Show("No se pudo Actualizar el Registro")
         End If
