@@ -19,7 +19,8 @@ Public Module Prueba
                 Cmd.ExecuteNonQuery()
             End Using
         End Using
-        GuardarRuta(Carpeta, "BDControlVehic.mdb")
+        sRuta = Carpeta
+        sBase = "BDControlVehic.mdb"
         Assert.IsTrue(EstablecerConexion(Archivo, sPassword))
         ObtieneDep()
         Login = "ADMIN"

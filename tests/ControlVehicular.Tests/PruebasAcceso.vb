@@ -4,6 +4,7 @@ Public Class PruebasAcceso
     <SetUp>
     Public Sub Inicia()
         NuevaBase()
+        GuardarRuta(sRuta, sBase)
         Login = Nothing
         Sesion = 0
     End Sub
