@@ -201,7 +201,7 @@ Partial Public Class FrmValesGasolina
             lsSqlDetalle = "Insert Into Tbl_DetalleBitacora Values('" & _
                             Mod_VariablesPublicas.Login & "'," & _
                             Mod_VariablesPublicas.Sesion & ",# " & _
-                            Format(Date.Now, "hh:mm:ss") & " #,'" & _
+                            Format(Date.Now, "HH:mm:ss") & " #,'" & _
                             Replace(lsMensajeBitacora, "'", "''") & "')"
 
             ' On failure the remaining rows are skipped, and no success message or print follows.
@@ -280,7 +280,7 @@ Partial Public Class FrmValesGasolina
             lsSqlDetalle = "Insert Into Tbl_DetalleBitacora Values('" & _
                             Mod_VariablesPublicas.Login & "'," & _
                             Mod_VariablesPublicas.Sesion & ",# " & _
-                            Format(Date.Now, "hh:mm:ss") & " #,'" & _
+                            Format(Date.Now, "HH:mm:ss") & " #,'" & _
                             Replace(lsMensajeBitacora, "'", "''") & "')"
 
             If Not Graba_ValesGasolina(lsSqlvales, lsSqlUpdate, lsSqlDetalle) Then Exit Sub

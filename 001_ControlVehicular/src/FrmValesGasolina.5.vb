@@ -45,12 +45,11 @@ Partial Public Class FrmValesGasolina
                 'Insertar Bitácora
                 lsDatos = "Se Elimino Vale de Gasolina: No. Económico: " & TxtNo_Economico.Text & "  Folio: " & lnFolioRecibo & "  Subfolio: " & lnSubFolio
                 ' No column list, so the values must follow the table's column order: login,
-                ' session, time, text. The hh format is a 12-hour clock, so 14:05:09 is written as
-                ' 02:05:09.
+                ' session, time, text.
                 lsQueryBitacora = "Insert Into Tbl_DetalleBitacora Values" _
                                 & "('" & Login & "'," _
                                 & Sesion & ",# " _
-                                & Format(Date.Now, "hh:mm:ss") & " #," _
+                                & Format(Date.Now, "HH:mm:ss") & " #," _
                                 & "'" & Replace(lsDatos, "'", "''") & "')"
 
                 ' The grid and fields are reloaded only when the save reports True. After a
