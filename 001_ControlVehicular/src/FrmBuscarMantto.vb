@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On 
 ''' <summary>
-''' Hidden rather than closed, so the caller can still read pubSeleccionarMantto and the chosen row
-''' afterwards.
+''' Hidden rather than closed (DialogResult ends ShowDialog and hides the form; under Mono, Hide would leave
+''' the caller disabled), so the caller can still read pubSeleccionarMantto and the chosen row afterwards.
 ''' </summary>
 Public Class FrmBuscarMantto
 
@@ -20,17 +20,17 @@ Public Class FrmBuscarMantto
     End Sub
 
     Private Sub BtnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub BtnSeleccionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSeleccionar.Click
         pubSeleccionarMantto = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub lvwMantto_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwMantto.DoubleClick
         pubSeleccionarMantto = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     ''' <summary>

@@ -832,7 +832,8 @@ Partial Class FrmMantenimiento
         Me.Controls.Add(Me.tctlMantto)
         Me.Controls.Add(Me.gpobVehiculo)
         Me.Controls.Add(Me.ToolBar1)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        ' FixedDialog y no FixedToolWindow: Mono no dibuja el menu (Reportes) de una ventana de herramientas
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Menu = Me.MnuMantenimiento
         Me.Name = "FrmMantenimiento"
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Show

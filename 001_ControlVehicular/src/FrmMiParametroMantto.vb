@@ -13,15 +13,16 @@ Partial Public Class FrmMiParametroMantto
 
     Private Sub BtnCancelar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
         ' Only hides; pubAceptar keeps whatever value it already had.
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub BtnAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
         'Aceptar los Datos Ingresados
         If ValidaDatos() Then
             pubAceptar = True
-            ' Hide instead of Close so the caller can still read pubAceptar and the controls.
-            Me.Hide()
+            ' Hides instead of closing so the caller can still read pubAceptar and the controls
+            ' (through DialogResult: under Mono, Hide would leave the caller disabled).
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 
