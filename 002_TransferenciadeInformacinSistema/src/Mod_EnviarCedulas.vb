@@ -14,18 +14,21 @@ Module Mod_EnviarCedulas
         Dim Cambios, Recibidos As DataSet
         Dim Columnas As String = ""
         Dim Columna As DataColumn
+        Dim Direcciones As Specialized.NameValueCollection
 
         If Not (ValidaDirectorio() AndAlso EstablecerConexion(sRuta & sBase, sPassword)) Then
             Return "No se encontró la Base de Datos del Sistema de Control Vehicular"
         End If
         ObtieneDep()
-        ' Cada servicio toma su dirección del archivo de configuración del programa
+        ' Cada servicio toma su dirección del archivo de configuración del programa (leído antes de crearlos:
+        ' en Mono, fuera del dominio principal, crear un servicio cambia la configuración que se lee)
+        Direcciones = ConfigurationManager.AppSettings
         Altas = New ProxyCedulaAltas.CedulaAltasWse
-        Altas.Url = ConfigurationManager.AppSettings("CedulaAltas")
+        Altas.Url = Direcciones("CedulaAltas")
         Bajas = New ProxyCedulaBajas.CedulaBajasWse
-        Bajas.Url = ConfigurationManager.AppSettings("CedulaBajas")
+        Bajas.Url = Direcciones("CedulaBajas")
         Transferencias = New ProxyCedulaTransferencias.CedulaTransferenciasWse
-        Transferencias.Url = ConfigurationManager.AppSettings("CedulaTransferencias")
+        Transferencias.Url = Direcciones("CedulaTransferencias")
         Try
             EnviarCedulas = "Cédulas de Alta enviadas: " & Envia_Cedulas("Tbl_CedulaAlta") & vbCrLf & _
                             "Cédulas de Baja enviadas: " & Envia_Cedulas("Tbl_CedulaBaja") & vbCrLf & _
