@@ -54,8 +54,8 @@ Module Mod_VariablesPublicas
             Cn.Open()
             Resultados = Cmd.ExecuteReader()
             If Resultados.Read() Then
-                Dep = Resultados.Item(0) & ""
-                NombreDep = Resultados.Item(1) & ""
+                Dep = Resultados.Item("Cve_Dep") & ""
+                NombreDep = Resultados.Item("Descripcion_Dep") & ""
             End If
             Resultados.Close()
             Cn.Close()

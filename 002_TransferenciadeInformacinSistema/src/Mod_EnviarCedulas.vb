@@ -30,9 +30,9 @@ Module Mod_EnviarCedulas
         Transferencias = New ProxyCedulaTransferencias.CedulaTransferenciasWse
         Transferencias.Url = Direcciones("CedulaTransferencias")
         Try
-            EnviarCedulas = "Cédulas de Alta enviadas: " & Envia_Cedulas("Tbl_CedulaAlta") & vbCrLf & _
-                            "Cédulas de Baja enviadas: " & Envia_Cedulas("Tbl_CedulaBaja") & vbCrLf & _
-                            "Cédulas de Transferencia enviadas: " & Envia_Cedulas("Tbl_CedulaTransferencia") & vbCrLf
+            EnviarCedulas = "Cédulas de Alta enviadas: " & Envia_Cedulas("Tbl_CedulaAlta", "A") & vbCrLf & _
+                            "Cédulas de Baja enviadas: " & Envia_Cedulas("Tbl_CedulaBaja", "B") & vbCrLf & _
+                            "Cédulas de Transferencia enviadas: " & Envia_Cedulas("Tbl_CedulaTransferencia", "T") & vbCrLf
             ' Cambios de placas y estado físico hechos en Modificar No. de Placa
             Cambios = Obtiene_Datos(New DataSet("Dst"), "Tbl_VehiculosActualizacion", "Select * From Tbl_VehiculosActualizacion")
             If Cambios.Tables(0).Rows.Count > 0 Then
@@ -58,22 +58,22 @@ Module Mod_EnviarCedulas
         End Try
     End Function
 
-    ' Envía cada cédula lista (Status S) de la tabla, con sus vehículos, y graba el Status que responde el Servicio
-    Private Function Envia_Cedulas(ByVal Tabla As String) As Integer
+    ' Envía cada cédula lista (Status S) de la clase (A, B o T), con sus vehículos, y graba el Status que responde el Servicio
+    Private Function Envia_Cedulas(ByVal Tabla As String, ByVal Clase As String) As Integer
         Dim Cedulas As DataTable = Obtiene_Datos(New DataSet, Tabla, "Select Id_Cedula From " & Tabla & " Where Status='S'").Tables(0)
         Dim Cedula As DataRow
         Dim DstEnvio, Respuesta As DataSet
 
         For Each Cedula In Cedulas.Rows
             DstEnvio = Obtiene_Datos(New DataSet("DstEnvio"), Tabla, "Select * From " & Tabla & " Where Id_Cedula=?", Cedula("Id_Cedula"))
-            If Tabla = "Tbl_CedulaAlta" Then
+            If Clase = "A" Then
                 Obtiene_Datos(DstEnvio, "Tbl_Vehiculos", "Select * From Tbl_Vehiculos Where Id_Cedula=?", Cedula("Id_Cedula"))
                 Respuesta = Altas.EnvioCedulaAlta(DstEnvio)
             Else
                 ' Los vehículos de una solicitud de baja o transferencia
-                Obtiene_Datos(DstEnvio, "Tbl_VehiculosSolicitud", "Select * From Tbl_VehiculosSolicitud Where Id_Cedula=?", Cedula("Id_Cedula"))
-                Obtiene_Datos(DstEnvio, "Tbl_Vehiculos", "Select * From Tbl_Vehiculos Where No_Economico In (Select No_Economico From Tbl_VehiculosSolicitud Where Id_Cedula=?)", Cedula("Id_Cedula"))
-                If Tabla = "Tbl_CedulaBaja" Then
+                Obtiene_Datos(DstEnvio, "Tbl_VehiculosSolicitud", "Select * From Tbl_VehiculosSolicitud Where ClaseCedula=? And Id_Cedula=?", Clase, Cedula("Id_Cedula"))
+                Obtiene_Datos(DstEnvio, "Tbl_Vehiculos", "Select * From Tbl_Vehiculos Where No_Economico In (Select No_Economico From Tbl_VehiculosSolicitud Where ClaseCedula=? And Id_Cedula=?)", Clase, Cedula("Id_Cedula"))
+                If Clase = "B" Then
                     Respuesta = Bajas.EnvioCedulaBaja(DstEnvio)
                 Else
                     Obtiene_Datos(DstEnvio, "Tbl_TitularesCedTrans", "Select * From Tbl_TitularesCedTrans Where Id_Cedula=?", Cedula("Id_Cedula"))
@@ -85,13 +85,14 @@ Module Mod_EnviarCedulas
         Return Cedulas.Rows.Count
     End Function
 
-    Private Function Obtiene_Datos(ByVal Ds As DataSet, ByVal Tabla As String, ByVal Sql As String, Optional ByVal Id_Cedula As Object = Nothing) As DataSet
+    Private Function Obtiene_Datos(ByVal Ds As DataSet, ByVal Tabla As String, ByVal Sql As String, ByVal ParamArray Valores() As Object) As DataSet
         Dim Cn As New OleDbConnection(Conectar)
         Dim Adaptador As New OleDbDataAdapter
+        Dim Valor As Object
         Adaptador.SelectCommand = New OleDbCommand(Sql, Cn)
-        If Not Id_Cedula Is Nothing Then
-            Adaptador.SelectCommand.Parameters.AddWithValue("?", Id_Cedula)
-        End If
+        For Each Valor In Valores
+            Adaptador.SelectCommand.Parameters.AddWithValue("?", Valor)
+        Next
         Cn.Open()
         Adaptador.Fill(Ds, Tabla)
         Cn.Close()

@@ -3,9 +3,6 @@ Imports Transferencia_de_Información_Sistema_de_Vehiculos
 ' Enviar Cédulas (002) contra el sustituto de VehiculosServices, iniciado en un puerto libre de 127.0.0.1
 Public Class EnviarCedulasTests
 
-    Const DEP1 As String = ""
-    Const DEP2 As String = "Update Cat_Dependencia Set Cve_Dep='00002';"
-
     Private Servicio As Process
     Private Puerto As Integer
     Private RutaAnterior, BaseAnterior As String
@@ -67,12 +64,11 @@ Public Class EnviarCedulasTests
     End Function
 
     <Test> Public Sub EnviaLasCedulasListasYGuardaSuStatus()
-        Dim B As String = Base(DEP1 & _
-            "Insert Into Tbl_CedulaAlta (Id_Cedula,Status) Values ('A1','S'),('A2','D');" & _
+        Dim B As String = Base("Insert Into Tbl_CedulaAlta (Id_Cedula,Status) Values ('A1','S'),('A2','D');" & _
             "Insert Into Tbl_Vehiculos (Id_Cedula,No_Economico) Values ('A1','E1');" & _
             "Insert Into Tbl_CedulaBaja (Id_Cedula,Status) Values ('B1','S');" & _
-            "Insert Into Tbl_VehiculosSolicitud (Id_Cedula,No_Economico) Values ('B1','E1');" & _
-            "Insert Into Tbl_CedulaTransferencia (Id_Cedula,Status,CveDepReceptora) Values ('T1','S','00002');" & _
+            "Insert Into Tbl_VehiculosSolicitud Values ('B','B1','E1','');" & _
+            "Insert Into Tbl_CedulaTransferencia (Id_Cedula,Status,CveDepReceptora) Values ('T1','S','00013');" & _
             "Insert Into Tbl_TitularesCedTrans (Id_Cedula) Values ('T1');")
         IniciaServicio()
         StringAssert.StartsWith("Cédulas de Alta enviadas: 1", EnviarCedulas())
@@ -83,20 +79,19 @@ Public Class EnviarCedulasTests
     End Sub
 
     <Test> Public Sub EnviaLosCambiosDeVehiculosYVaciaLaTabla()
-        Dim B As String = Base(DEP1 & "Insert Into Tbl_VehiculosActualizacion (No_Economico,Placas) Values ('E1','ABC123');")
+        Dim B As String = Base("Insert Into Tbl_VehiculosActualizacion (No_Economico,Placas) Values ('E1','ABC123');")
         IniciaServicio()
         EnviarCedulas()
         Assert.AreEqual(0, Sql(B, "Select Count(*) From Tbl_VehiculosActualizacion"))
     End Sub
 
     <Test> Public Sub RecibeEnTmpVehiculosLosVehiculosTransferidosALaDependencia()
-        Base(DEP1 & _
-            "Insert Into Tbl_CedulaTransferencia (Id_Cedula,Status,CveDepReceptora) Values ('T1','S','00002');" & _
+        Base("Insert Into Tbl_CedulaTransferencia (Id_Cedula,Status,CveDepReceptora) Values ('T1','S','00013');" & _
             "Insert Into Tbl_Vehiculos (Id_Cedula,No_Economico,Fecha_Alta) Values ('A1','E1','2008-03-05 00:00:00');" & _
-            "Insert Into Tbl_VehiculosSolicitud (Id_Cedula,No_Economico) Values ('T1','E1');")
+            "Insert Into Tbl_VehiculosSolicitud Values ('T','T1','E1','');")
         IniciaServicio()
         EnviarCedulas()
-        Dim B2 As String = Base(DEP2)
+        Dim B2 As String = Base("Update Cat_Dependencia Set Cve_Dep='00013';")
         StringAssert.EndsWith("Transferencia: 1", EnviarCedulas())
         Assert.AreEqual("E1", Sql(B2, "Select No_Economico From Tmp_Vehiculos"))
         ' Ya entregados, no se reciben otra vez
@@ -105,8 +100,7 @@ Public Class EnviarCedulasTests
     End Sub
 
     <Test> Public Sub SinServicioAvisaYNoCambiaNada()
-        Dim B As String = Base(DEP1 & _
-            "Insert Into Tbl_CedulaAlta (Id_Cedula,Status) Values ('A1','S');" & _
+        Dim B As String = Base("Insert Into Tbl_CedulaAlta (Id_Cedula,Status) Values ('A1','S');" & _
             "Insert Into Tbl_VehiculosActualizacion (No_Economico,Placas) Values ('E1','ABC123');")
         StringAssert.StartsWith("No se pudo comunicar con el Servicio de Vehículos", EnviarCedulas())
         Assert.AreEqual("S", Sql(B, "Select Status From Tbl_CedulaAlta Where Id_Cedula='A1'"))
