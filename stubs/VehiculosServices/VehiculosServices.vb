@@ -57,7 +57,7 @@ Module VehiculosServices
     Private Function Ejecuta(ByVal Servicio As String, ByVal Operacion As String, ByVal Parametro As XmlNode) As Object
         Dim Respuesta As New DataSet("Respuesta")
         Dim Tabla As DataTable
-        Dim Cedula As DataRow
+        Dim Cedula As DataRow = Nothing
 
         Select Case Operacion
             Case "EnvioCedulaAlta", "EnvioCedulaBaja", "EnvioCedulaTransferencia"
