@@ -1,6 +1,7 @@
 Imports Transferencia_de_Información_Sistema_de_Vehiculos
 
 ' Enviar Cédulas (002) contra el sustituto de VehiculosServices, iniciado en un puerto libre de 127.0.0.1
+<Timeout(60000)>
 Public Class EnviarCedulasTests
 
     Private Servicio As Process
