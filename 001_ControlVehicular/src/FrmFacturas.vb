@@ -77,9 +77,9 @@ Public Class FrmFacturas
             pbGuardar = False
         End If
 
-        ' The form is hidden rather than closed, whether or not the save worked. The caller reads
-        ' pbGuardar to learn the result.
-        Me.Hide()
+        ' The form is hidden rather than closed, whether or not the save worked (through DialogResult:
+        ' under Mono, Hide would leave the caller disabled). The caller reads pbGuardar to learn the result.
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
@@ -160,8 +160,8 @@ Public Class FrmFacturas
 
     Private Sub FrmFacturas_Closed(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles MyBase.Closed
-        ' Closing the window counts as not saved.
-        pbGuardar = False
+        ' Closing the window counts as not saved (Guardar also ends the dialog, with OK, and fires this).
+        If Me.DialogResult <> DialogResult.OK Then pbGuardar = False
         Me.Hide()
     End Sub
 

@@ -8,17 +8,18 @@ Public Class FrmMiParametroFecEntrega
     End Sub
 
     ''' <summary>
-    ''' Set True only by Aceptar. Both buttons hide the form so the caller can read its controls.
+    ''' Set True only by Aceptar. Both buttons hide the form (through DialogResult: under Mono, Hide
+    ''' would leave the caller disabled) so the caller can read its controls.
     ''' </summary>
     Public pbAceptar As Boolean
 
     Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
         pbAceptar = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub BtnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
 End Class

@@ -22,12 +22,13 @@ Public Class FrmMiParametroPeriodo
 
     Private Sub BtnAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
         pbAceptar = True
-        ' Hide leaves the form and its dates in place for the caller to read.
-        Me.Hide()
+        ' Hiding (through DialogResult: under Mono, Hide would leave the caller disabled) leaves the
+        ' form and its dates in place for the caller to read.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub BtnCancelar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub DtpFec_Inicial_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DtpFec_Inicial.KeyPress

@@ -19,12 +19,13 @@ Public Class FrmMiParametroUbica
 
     Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
         pbAceptar = True
-        ' Hiding rather than closing keeps the chosen area and dates readable by the caller.
-        Me.Hide()
+        ' Hiding rather than closing keeps the chosen area and dates readable by the caller
+        ' (through DialogResult: under Mono, Hide would leave the caller disabled).
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub BtnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub TxtMiParametro_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)

@@ -205,6 +205,8 @@ Partial Public Class FrmValesGasolina
         ' The existing note says this bind always fires CurrentCellChanged. pbLlenandoDataSet is
         ' raised only for the duration of the bind.
         GrdRecibos.SetDataBinding(Dataset, "Tbl_ValesGasolina")       'NOTA: Esta instruccion siempre dispara el evento CurrentcellChanged
+        ' The grid is read-only: no new row (Mono's DataGrid would try to edit one in an empty grid).
+        CType(CType(Me.BindingContext(Dataset, "Tbl_ValesGasolina"), CurrencyManager).List, DataView).AllowNew = False
         pbLlenandoDataSet = False
         Conexion.Close()
     End Sub

@@ -102,7 +102,9 @@ Partial Public Class FrmValesGasolina
     ''' </summary>
     Private Sub InicializaControles()
         'Refrescar información
-        If GrdRecibos.CurrentRowIndex = -1 Or pbLlenandoDataSet Then Exit Sub
+        ' Mono's DataGrid reports row 0 on an empty grid, so the list position (-1 when empty) is
+        ' checked too.
+        If GrdRecibos.CurrentRowIndex = -1 Or pbLlenandoDataSet OrElse Me.BindingContext(GrdRecibos.DataSource, GrdRecibos.DataMember).Position = -1 Then Exit Sub
 
         Dim lNo_Fila As Integer = GrdRecibos.CurrentRowIndex
         With GrdRecibos
@@ -260,8 +262,9 @@ Partial Public Class FrmValesGasolina
             pbAvanza = False
             Mod_LecturasBD.Selecciona_Combo(CmbNoFactura)
             pbAvanza = True
-            ' After the refill, the newly saved invoice is selected by the id from the dialog.
-            CmbNoFactura.SelectedValue = Formulario.TxtId_Factura.Text
+            ' After the refill, the newly saved invoice is selected by the id from the dialog (as a
+            ' number: Mono's combo matches the value by type).
+            CmbNoFactura.SelectedValue = CInt(Formulario.TxtId_Factura.Text)
             pnId_Factura = Me.CmbNoFactura.SelectedValue
             TxtMontoDisponible.Text = ObtieneDisponible(CmbNoFactura.SelectedValue)
         End If

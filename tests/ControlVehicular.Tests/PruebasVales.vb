@@ -1,0 +1,228 @@
+<TestFixture>
+Public Class PruebasVales
+
+    Private Forma As FrmValesGasolina
+
+    <SetUp>
+    Public Sub Inicia()
+        NuevaBase()
+        Ejecuta("Insert Into Cat_Personal (Id_Empleado, Nombre, Apellido_Paterno, Apellido_Materno, Activo) Values (7, 'JUAN', 'PEREZ', 'LOPEZ', True)")
+        Ejecuta("Insert Into Tbl_Resguardo (No_Economico, Id_Empleado, Status) Values ('ECO-1', 7, 'A')")
+        Ejecuta("Insert Into Tbl_FacturaValesGasolina Values (5, 'F-100', 'GASOLINERA', 1000, 1000, #01/10/2008#, #01/20/2008#)")
+        Forma = New FrmValesGasolina
+        ' La rejilla necesita su ventana para mover el renglon actual (Mono)
+        Assert.AreNotEqual(IntPtr.Zero, Forma.GrdRecibos.Handle)
+        Invoca(Forma, "FrmValesGasolina_Load", Forma, EventArgs.Empty)
+    End Sub
+
+    <TearDown>
+    Public Sub Termina()
+        Forma.Dispose()
+    End Sub
+
+    ' Corre la accion y devuelve lo que el visor de reportes mostro
+    Private Function Visor(ByVal Accion As Action) As String
+        Dim Texto As String = Nothing
+        Dialogos("FrmReportes") = Sub(F As Form)
+                                      Texto = CType(F, FrmReportes).CrwVistaPreliminar.Text
+                                      F.Close()
+                                  End Sub
+        Accion()
+        Return Texto
+    End Function
+
+    Private Sub Agrega(ByVal Economico As String)
+        Clic(Forma, "Agregar_Click")
+        Forma.TxtNo_Economico.Text = Economico
+        Invoca(Forma, "TxtNo_Economico_Validating", Forma.TxtNo_Economico, New ComponentModel.CancelEventArgs)
+        Forma.CmbNoFactura.SelectedValue = 5
+    End Sub
+
+    ' Un rango de folios con su valor, como lo captura el usuario
+    Private Sub Captura(ByVal Inicial As String, ByVal Final As String, ByVal ValorVale As String)
+        Forma.TxtFolio_Inicial.Text = Inicial
+        Forma.TxtFolio_Final.Text = Final
+        Invoca(Forma, "TxtFolio_Final_Validating", Forma.TxtFolio_Final, New ComponentModel.CancelEventArgs)
+        Forma.TxtValor_Vale.Text = ValorVale
+        Clic(Forma, "BtnAgregarVales_Click")
+    End Sub
+
+    Private Function Graba() As String
+        Forma.TxtUso.Text = "COMISION"
+        Forma.TxtRecibio.Text = "PEDRO"
+        Return Visor(Sub() Clic(Forma, "Grabar_Click"))
+    End Function
+
+    Private Function Disponible() As Double
+        Return Valor("Select MontoDisponible From Tbl_FacturaValesGasolina Where Id_Factura=5")
+    End Function
+
+    <Test>
+    Public Sub AgregarFacturaLaGuardaYQuedaSeleccionada()
+        Agrega("ECO-1")
+        Dialogos("FrmFacturas") = Sub(F As Form)
+                                      Dim Factura As FrmFacturas = F
+                                      Factura.TxtId_Factura.Text = "9"
+                                      Factura.TxtNoFactura.Text = "F-200"
+                                      Factura.TxtCompañia.Text = "PEMEX"
+                                      Factura.TxtMontoTotal.Text = "2,500.00"
+                                      Clic(Factura, "BtnGuardar_Click")
+                                  End Sub
+        Clic(Forma, "BtnAgregarFactura_Click")
+        Assert.AreEqual(2500, Valor("Select MontoDisponible From Tbl_FacturaValesGasolina Where Id_Factura=9 And MontoTotal=2500"))
+        Assert.AreEqual(9, Forma.CmbNoFactura.SelectedValue)
+        Assert.AreEqual("2,500.00", Forma.TxtMontoDisponible.Text)
+    End Sub
+
+    <Test>
+    Public Sub GrabarUnReciboDescuentaLaFacturaEscribeLaBitacoraYMuestraElVale()
+        Agrega("ECO-1")
+        Captura("101", "110", "50.00")
+        Captura("201", "202", "100.00")
+        Dim Texto As String = Graba()
+        Assert.AreEqual({"¡ Los vales se guardaron correctamente !"}, Mensajes.ToArray())
+        StringAssert.Contains(sRuta & "ReciboValesGasolina.rpt", Texto)
+        StringAssert.Contains("{Tbl_ValesGasolina.FolioRecibo}=1" & vbCrLf, Texto)
+        Assert.AreEqual(2, Valor("Select Count(*) From Tbl_ValesGasolina Where FolioRecibo=1 And No_Economico='ECO-1' And Uso='COMISION'"))
+        Assert.AreEqual(300, Disponible())
+        Assert.AreEqual(2, Valor("Select Count(*) From Tbl_DetalleBitacora Where DescripcionMov Like 'Alta a Vale de Gasolina: No. Económico: ECO-1  Folio: 1%'"))
+        Assert.AreEqual("1", Forma.TxtFolioRecibo.Text)
+    End Sub
+
+    <Test>
+    Public Sub UnVehiculoSinResguardoOUnCostoMayorAlSaldoSeRechazan()
+        Clic(Forma, "Agregar_Click")
+        Forma.TxtNo_Economico.Text = "ECO-9"
+        Dim Cancela As New ComponentModel.CancelEventArgs
+        Invoca(Forma, "TxtNo_Economico_Validating", Forma.TxtNo_Economico, Cancela)
+        Assert.IsTrue(Cancela.Cancel)
+        StringAssert.StartsWith("¡ El vehículo no se encuentra resguardado !", Mensajes(0))
+
+        ' El saldo alcanza justo para 20 vales de 50; despues ni un vale de 1
+        Clic(Forma, "Cancelar_Click")
+        Agrega("ECO-1")
+        Captura("1", "21", "50.00")
+        Captura("1", "20", "50.00")
+        Captura("21", "21", "1.00")
+        Assert.AreEqual(1, Forma.LvwVales.Items.Count)
+        Assert.AreEqual("0.00", Forma.TxtMontoDisponible.Text)
+        Assert.AreEqual("El monto Total de todos los Vales es mayor que lo disponible en la Factura", Mensajes(1))
+        Assert.AreEqual(3, Mensajes.Count)
+    End Sub
+
+    <Test>
+    Public Sub LosFoliosEncimadosEnLaFacturaOEnLaListaSeRechazan()
+        Ejecuta("Insert Into Tbl_ValesGasolina Values (1, 0, 5, 'ECO-1', #03/05/2008#, 101, 110, 10, 10, 'X', 'Y', '', 0, 0)")
+        Ejecuta("Insert Into Tbl_ValesGasolina Values (2, 0, 6, 'ECO-1', #03/05/2008#, 300, 310, 11, 10, 'X', 'Y', '', 0, 0)")
+        Agrega("ECO-1")
+        Captura("95", "101", "10.00")
+        Captura("300", "305", "10.00")
+        Captura("111", "120", "10.00")
+        Captura("90", "111", "10.00")
+        Assert.AreEqual({"¡ El folio final ya se encuentra registrado", "¡ El folio final ya se encuentra registrado",
+                         "¡ El folio no. 101 ya se encuentra registrado", "¡ El folio no. 101 ya se encuentra registrado"}, Mensajes.ToArray())
+        Mensajes.Clear()
+        Captura("115", "130", "10.00")
+        Assert.AreEqual({"¡ El folio inicial ya se encuentra registrado"}, Mensajes.ToArray())
+        Assert.AreEqual(2, Forma.LvwVales.Items.Count)
+    End Sub
+
+    <Test>
+    Public Sub ModificarYEliminarDevuelvenElMontoALaFactura()
+        Agrega("ECO-1")
+        Captura("101", "110", "50.00")
+        Graba()
+        Clic(Forma, "Modificar_Click")
+        Assert.AreEqual("1,000.00", Forma.TxtMontoDisponible.Text)
+        Captura("101", "104", "50.00")
+        Graba()
+        Assert.AreEqual(800, Disponible())
+        Assert.AreEqual(4, Valor("Select No_Vales From Tbl_ValesGasolina Where FolioRecibo=1 And Subfolio=0"))
+
+        Respuesta = DialogResult.Yes
+        Clic(Forma, "Eliminar_Click")
+        Assert.AreEqual(1000, Disponible())
+        Assert.AreEqual(0, Valor("Select Count(*) From Tbl_ValesGasolina"))
+        Assert.AreEqual(1, Valor("Select Count(*) From Tbl_DetalleBitacora Where DescripcionMov Like 'Se Elimino Vale de Gasolina:%Folio: 1  Subfolio: 0'"))
+    End Sub
+
+    <Test>
+    Public Sub BuscarFiltraLosRecibosPorVehiculo()
+        Ejecuta("Insert Into Tbl_ValesGasolina Values (1, 0, 5, 'ECO-1', #03/05/2008#, 101, 110, 10, 10, 'X', 'Y', '', 0, 0)")
+        Ejecuta("Insert Into Tbl_ValesGasolina Values (2, 0, 5, 'ECO-2', #03/05/2008#, 111, 112, 2, 10, 'X', 'Y', '', 0, 0)")
+        Clic(Forma, "Actualizar_Click")
+        Assert.AreEqual(2, CType(Forma.GrdRecibos.DataSource, DataSet).Tables(0).Rows.Count)
+        Dialogos("FrmMiParametro") = Sub(F As Form)
+                                         CType(F, FrmMiParametro).TxtMiParametro.Text = "ECO-2"
+                                         Clic(F, "BtnAceptar_Click")
+                                     End Sub
+        ' El icono del dialogo se lee de ..\Iconos, junto a la carpeta del programa
+        Dim Carpeta As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "..", "001_ControlVehicular", "src", "bin")
+        Try
+            Clic(Forma, "Buscar_Click")
+        Finally
+            Environment.CurrentDirectory = Carpeta
+        End Try
+        Assert.AreEqual(1, CType(Forma.GrdRecibos.DataSource, DataSet).Tables(0).Rows.Count)
+        Assert.AreEqual("ECO-2", Forma.GrdRecibos(0, 1))
+        Assert.AreEqual("20.00", Forma.TxtTotalenVales.Text)
+    End Sub
+
+    ' Abre el reporte de un menu; el dialogo de parametros, si lo hay, se llena y se acepta
+    Private Function Reporte(ByVal Menu As String, Optional ByVal Dialogo As String = "", Optional ByVal Llena As Action(Of Object) = Nothing) As String
+        If Dialogo <> "" Then Dialogos(Dialogo) = Sub(F As Form)
+                                                      Llena(F)
+                                                      Clic(F, "BtnAceptar_Click")
+                                                  End Sub
+        Return Visor(Sub() Clic(Forma, Menu))
+    End Function
+
+    <Test>
+    Public Sub CadaReporteLlegaAlVisorConSuFormulaYPeriodo()
+        Dim Marzo As Action(Of Object) = Sub(F)
+                                             Dim Inicial As DateTimePicker = F.Controls("DtpFec_Inicial")
+                                             Dim Final As DateTimePicker = F.Controls("DtpFec_Final")
+                                             Inicial.Value = New Date(2008, 3, 1)
+                                             Final.Value = New Date(2008, 3, 31)
+                                         End Sub
+        Dim Rango As String = "{Tbl_ValesGasolina.Fec_Entrega} In (# 03/01/2008 #) To (# 03/31/2008 #)"
+        Dim Factura As Action(Of Object) = Sub(F) CType(F, FrmMiParametroComboBox).CmbMiParametro.SelectedValue = 5
+        Dim Texto As String
+
+        StringAssert.Contains(sRuta & "ValesGasolina.rpt" & vbCrLf & "Parámetro 0: " & GetTitulo1(), Reporte("ReporteValesGasGeneral_Click"))
+        Texto = Reporte("ReporteValesGasNoEconomico_Click", "FrmMiParametroEconPeriodo", Sub(F)
+                                                                                          CType(F, FrmMiParametroEconPeriodo).TxtMiParametro.Text = "ECO-1"
+                                                                                          Marzo(F)
+                                                                                      End Sub)
+        StringAssert.Contains("Parámetro 1: DEL 01/03/2008 AL 31/03/2008", Texto)
+        StringAssert.Contains("{Tbl_ValesGasolina.No_Economico}='ECO-1' And " & Rango, Texto)
+        Texto = Reporte("ReporteValesGasUbicacion_Click", "FrmMiParametroUbica", Sub(F)
+                                                                                     CType(F, FrmMiParametroUbica).CmbId_Area.SelectedValue = "000120100000000"
+                                                                                     Marzo(F)
+                                                                                 End Sub)
+        StringAssert.Contains("{Tbl_Vehiculos.Cve_Area}='000120100000000' And " & Rango, Texto)
+        StringAssert.Contains(sRuta & "ConsecutivoFolios.rpt", Reporte("ReporteValesGasNoFolio_Click"))
+        Texto = Reporte("ReporteValesGasDotacionSem_Click", "FrmMiParametroComboBox", Factura)
+        StringAssert.Contains("DotacionSemanal.rpt", Texto)
+        StringAssert.Contains("{Tbl_ValesGasolina.Id_Factura}=5", Texto)
+        Texto = Reporte("ReporteValesGasDotacionMen_Click", "FrmMiParametroPeriodo", Marzo)
+        StringAssert.Contains("DotacionMensual.rpt", Texto)
+        StringAssert.Contains("Parámetro 1: DEL 01/03/2008 AL 31/03/2008" & vbCrLf & "Fórmula de selección: " & Rango, Texto)
+        Texto = Reporte("BitacoraFactura_Click", "FrmMiParametroComboBox", Factura)
+        StringAssert.Contains("BitacoraValesGasolina.rpt", Texto)
+        StringAssert.Contains("Fórmula de selección: {Tbl_ValesGasolina.Id_Factura}=5", Texto)
+        StringAssert.Contains("Fórmula de selección: " & Rango, Reporte("BitacoraFecha_Click", "FrmMiParametroPeriodo", Marzo))
+        StringAssert.Contains(sRuta & "ListadoFacturas.rpt", Reporte("ReporteListadoFacturas_Click"))
+        Dim Vale As Action(Of Object) = Sub(F)
+                                            CType(F, FrmMiParametroFecEntrega).TxtMiParametro.Text = "12"
+                                            CType(F, FrmMiParametroFecEntrega).DtpFec_Parametro.Value = New Date(2008, 3, 25)
+                                        End Sub
+        For Each Menu As String In {"ReporteValesGasolina_Click", "Imprimir_Click"}
+            Texto = Reporte(Menu, "FrmMiParametroFecEntrega", Vale)
+            StringAssert.Contains("ReciboValesGasolina.rpt", Texto)
+            StringAssert.Contains("{Tbl_ValesGasolina.FolioRecibo}=12 And {Tbl_ValesGasolina.Fec_Entrega}=# " & CStr(New Date(2008, 3, 25)) & " #", Texto)
+        Next
+    End Sub
+
+End Class
