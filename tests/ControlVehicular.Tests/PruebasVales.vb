@@ -53,6 +53,10 @@ Public Class PruebasVales
         Return Visor(Sub() Clic(Forma, "Grabar_Click"))
     End Function
 
+    Private Sub Recibo(ByVal Folio As Integer, ByVal Factura As Integer, ByVal Economico As String, ByVal Inicial As Integer, ByVal Final As Integer)
+        Ejecuta("Insert Into Tbl_ValesGasolina Values (" & Folio & ", 0, " & Factura & ", '" & Economico & "', #03/05/2008#, " & Inicial & ", " & Final & ", " & (Final - Inicial + 1) & ", 10, 'X', 'Y', '', 0, 0)")
+    End Sub
+
     Private Function Disponible() As Double
         Return Valor("Select MontoDisponible From Tbl_FacturaValesGasolina Where Id_Factura=5")
     End Function
@@ -112,8 +116,8 @@ Public Class PruebasVales
 
     <Test>
     Public Sub LosFoliosEncimadosEnLaFacturaOEnLaListaSeRechazan()
-        Ejecuta("Insert Into Tbl_ValesGasolina Values (1, 0, 5, 'ECO-1', #03/05/2008#, 101, 110, 10, 10, 'X', 'Y', '', 0, 0)")
-        Ejecuta("Insert Into Tbl_ValesGasolina Values (2, 0, 6, 'ECO-1', #03/05/2008#, 300, 310, 11, 10, 'X', 'Y', '', 0, 0)")
+        Recibo(1, 5, "ECO-1", 101, 110)
+        Recibo(2, 6, "ECO-1", 300, 310)
         Agrega("ECO-1")
         Captura("95", "101", "10.00")
         Captura("300", "305", "10.00")
@@ -148,19 +152,15 @@ Public Class PruebasVales
 
     <Test>
     Public Sub BuscarFiltraLosRecibosPorVehiculo()
-        Ejecuta("Insert Into Tbl_ValesGasolina Values (1, 0, 5, 'ECO-1', #03/05/2008#, 101, 110, 10, 10, 'X', 'Y', '', 0, 0)")
-        Ejecuta("Insert Into Tbl_ValesGasolina Values (2, 0, 5, 'ECO-2', #03/05/2008#, 111, 112, 2, 10, 'X', 'Y', '', 0, 0)")
+        Recibo(1, 5, "ECO-1", 101, 110)
+        Recibo(2, 5, "ECO-2", 111, 112)
         Clic(Forma, "Actualizar_Click")
         Assert.AreEqual(2, CType(Forma.GrdRecibos.DataSource, DataSet).Tables(0).Rows.Count)
-        Dialogos("FrmMiParametro") = Sub(F As Form)
-                                         CType(F, FrmMiParametro).TxtMiParametro.Text = "ECO-2"
-                                         Clic(F, "BtnAceptar_Click")
-                                     End Sub
         ' El icono del dialogo se lee de ..\Iconos, junto a la carpeta del programa
         Dim Carpeta As String = Environment.CurrentDirectory
         Environment.CurrentDirectory = IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "..", "001_ControlVehicular", "src", "bin")
         Try
-            Clic(Forma, "Buscar_Click")
+            Abre("Buscar_Click", "FrmMiParametro", "TxtMiParametro", "ECO-2")
         Finally
             Environment.CurrentDirectory = Carpeta
         End Try
@@ -169,10 +169,15 @@ Public Class PruebasVales
         Assert.AreEqual("20.00", Forma.TxtTotalenVales.Text)
     End Sub
 
-    ' Abre el reporte de un menu; el dialogo de parametros, si lo hay, se llena y se acepta
-    Private Function Reporte(ByVal Menu As String, Optional ByVal Dialogo As String = "", Optional ByVal Llena As Action(Of Object) = Nothing) As String
+    ' Corre un menu; en su dialogo, si lo hay, pone los valores (control, valor, ...) y acepta. Da lo que mostro el visor
+    Private Function Abre(ByVal Menu As String, ByVal Dialogo As String, ParamArray Valores() As Object) As String
         If Dialogo <> "" Then Dialogos(Dialogo) = Sub(F As Form)
-                                                      Llena(F)
+                                                      For i As Integer = 0 To Valores.Length - 1 Step 2
+                                                          Dim C As Control = F.Controls(Valores(i))
+                                                          If TypeOf C Is DateTimePicker Then CType(C, DateTimePicker).Value = Valores(i + 1)
+                                                          If TypeOf C Is ListControl Then CType(C, ListControl).SelectedValue = Valores(i + 1)
+                                                          If TypeOf C Is TextBox Then C.Text = Valores(i + 1)
+                                                      Next
                                                       Clic(F, "BtnAceptar_Click")
                                                   End Sub
         Return Visor(Sub() Clic(Forma, Menu))
@@ -180,48 +185,30 @@ Public Class PruebasVales
 
     <Test>
     Public Sub CadaReporteLlegaAlVisorConSuFormulaYPeriodo()
-        Dim Marzo As Action(Of Object) = Sub(F)
-                                             Dim Inicial As DateTimePicker = F.Controls("DtpFec_Inicial")
-                                             Dim Final As DateTimePicker = F.Controls("DtpFec_Final")
-                                             Inicial.Value = New Date(2008, 3, 1)
-                                             Final.Value = New Date(2008, 3, 31)
-                                         End Sub
+        Dim Marzo() As Object = {"DtpFec_Inicial", #3/1/2008#, "DtpFec_Final", #3/31/2008#}
+        Dim Periodo As String = "Parámetro 1: DEL 01/03/2008 AL 31/03/2008" & vbCrLf & "Fórmula de selección: "
         Dim Rango As String = "{Tbl_ValesGasolina.Fec_Entrega} In (# 03/01/2008 #) To (# 03/31/2008 #)"
-        Dim Factura As Action(Of Object) = Sub(F) CType(F, FrmMiParametroComboBox).CmbMiParametro.SelectedValue = 5
-        Dim Texto As String
-
-        StringAssert.Contains(sRuta & "ValesGasolina.rpt" & vbCrLf & "Parámetro 0: " & GetTitulo1(), Reporte("ReporteValesGasGeneral_Click"))
-        Texto = Reporte("ReporteValesGasNoEconomico_Click", "FrmMiParametroEconPeriodo", Sub(F)
-                                                                                          CType(F, FrmMiParametroEconPeriodo).TxtMiParametro.Text = "ECO-1"
-                                                                                          Marzo(F)
-                                                                                      End Sub)
-        StringAssert.Contains("Parámetro 1: DEL 01/03/2008 AL 31/03/2008", Texto)
-        StringAssert.Contains("{Tbl_ValesGasolina.No_Economico}='ECO-1' And " & Rango, Texto)
-        Texto = Reporte("ReporteValesGasUbicacion_Click", "FrmMiParametroUbica", Sub(F)
-                                                                                     CType(F, FrmMiParametroUbica).CmbId_Area.SelectedValue = "000120100000000"
-                                                                                     Marzo(F)
-                                                                                 End Sub)
-        StringAssert.Contains("{Tbl_Vehiculos.Cve_Area}='000120100000000' And " & Rango, Texto)
-        StringAssert.Contains(sRuta & "ConsecutivoFolios.rpt", Reporte("ReporteValesGasNoFolio_Click"))
-        Texto = Reporte("ReporteValesGasDotacionSem_Click", "FrmMiParametroComboBox", Factura)
+        StringAssert.Contains(sRuta & "ValesGasolina.rpt" & vbCrLf & "Parámetro 0: " & GetTitulo1(), Abre("ReporteValesGasGeneral_Click", ""))
+        StringAssert.Contains(Periodo & "{Tbl_ValesGasolina.No_Economico}='ECO-1' And " & Rango,
+            Abre("ReporteValesGasNoEconomico_Click", "FrmMiParametroEconPeriodo", Marzo.Concat({"TxtMiParametro", "ECO-1"}).ToArray()))
+        StringAssert.Contains(Periodo & "{Tbl_Vehiculos.Cve_Area}='000120100000000' And " & Rango,
+            Abre("ReporteValesGasUbicacion_Click", "FrmMiParametroUbica", Marzo.Concat({"CmbId_Area", "000120100000000"}).ToArray()))
+        StringAssert.Contains(sRuta & "ConsecutivoFolios.rpt", Abre("ReporteValesGasNoFolio_Click", ""))
+        Dim Texto As String = Abre("ReporteValesGasDotacionSem_Click", "FrmMiParametroComboBox", "CmbNoFactura", 5)
         StringAssert.Contains("DotacionSemanal.rpt", Texto)
-        StringAssert.Contains("{Tbl_ValesGasolina.Id_Factura}=5", Texto)
-        Texto = Reporte("ReporteValesGasDotacionMen_Click", "FrmMiParametroPeriodo", Marzo)
+        StringAssert.Contains("Fórmula de selección: {Tbl_ValesGasolina.Id_Factura}=5", Texto)
+        Texto = Abre("ReporteValesGasDotacionMen_Click", "FrmMiParametroPeriodo", Marzo)
         StringAssert.Contains("DotacionMensual.rpt", Texto)
-        StringAssert.Contains("Parámetro 1: DEL 01/03/2008 AL 31/03/2008" & vbCrLf & "Fórmula de selección: " & Rango, Texto)
-        Texto = Reporte("BitacoraFactura_Click", "FrmMiParametroComboBox", Factura)
+        StringAssert.Contains(Periodo & Rango, Texto)
+        Texto = Abre("BitacoraFactura_Click", "FrmMiParametroComboBox", "CmbNoFactura", 5)
         StringAssert.Contains("BitacoraValesGasolina.rpt", Texto)
         StringAssert.Contains("Fórmula de selección: {Tbl_ValesGasolina.Id_Factura}=5", Texto)
-        StringAssert.Contains("Fórmula de selección: " & Rango, Reporte("BitacoraFecha_Click", "FrmMiParametroPeriodo", Marzo))
-        StringAssert.Contains(sRuta & "ListadoFacturas.rpt", Reporte("ReporteListadoFacturas_Click"))
-        Dim Vale As Action(Of Object) = Sub(F)
-                                            CType(F, FrmMiParametroFecEntrega).TxtMiParametro.Text = "12"
-                                            CType(F, FrmMiParametroFecEntrega).DtpFec_Parametro.Value = New Date(2008, 3, 25)
-                                        End Sub
+        StringAssert.Contains(Periodo & Rango, Abre("BitacoraFecha_Click", "FrmMiParametroPeriodo", Marzo))
+        StringAssert.Contains(sRuta & "ListadoFacturas.rpt", Abre("ReporteListadoFacturas_Click", ""))
         For Each Menu As String In {"ReporteValesGasolina_Click", "Imprimir_Click"}
-            Texto = Reporte(Menu, "FrmMiParametroFecEntrega", Vale)
+            Texto = Abre(Menu, "FrmMiParametroFecEntrega", "TxtMiParametro", "12", "DtpFec_Parametro", #3/25/2008#)
             StringAssert.Contains("ReciboValesGasolina.rpt", Texto)
-            StringAssert.Contains("{Tbl_ValesGasolina.FolioRecibo}=12 And {Tbl_ValesGasolina.Fec_Entrega}=# " & CStr(New Date(2008, 3, 25)) & " #", Texto)
+            StringAssert.Contains("{Tbl_ValesGasolina.FolioRecibo}=12 And {Tbl_ValesGasolina.Fec_Entrega}=# " & CStr(#3/25/2008#) & " #", Texto)
         Next
     End Sub
 
