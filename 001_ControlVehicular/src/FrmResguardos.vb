@@ -196,12 +196,12 @@ Public Class FrmResguardos
         Select Case Opcion
             Case 1
                 ' Each condition is stored as the first letter of its item, so BUENO, REGULAR and
-                ' MALO become B, R and M. An unset StatusInicial compares equal to "" in VB, so a
-                ' new custody falls back to "N".
+                ' MALO become B, R and M, and the blank item a blank. An unset StatusInicial
+                ' compares equal to "" in VB, so a new custody falls back to "N".
                 Vehiculo = Inserta_ResguardoNuevo(txtNumEcon.Text, CmbEmpleado.SelectedValue, Dep, dtpFechaRes.Value, _
-                CDbl(txtkm.Text), CChar(Mid(CStr(CmbMotor.SelectedItem), 1, 1)), CChar(Mid(CStr(CmbFrenos.SelectedItem), 1, 1)), _
-                CChar(Mid(CStr(CmbSuspen.SelectedItem), 1, 1)), CChar(Mid(CStr(CmbElectrico.SelectedItem), 1, 1)), CChar(Mid(CStr(CmbRines.SelectedItem), 1, 1)), _
-                CChar(Mid(CStr(CmbAcumulador.SelectedItem), 1, 1)), CChar(Mid(CStr(CmbLlantas.SelectedItem), 1, 1)), txtCarrocerias.Text, txtManija.Text, _
+                CDbl(txtkm.Text), CChar(Mid(CStr(CmbMotor.SelectedItem) & " ", 1, 1)), CChar(Mid(CStr(CmbFrenos.SelectedItem) & " ", 1, 1)), _
+                CChar(Mid(CStr(CmbSuspen.SelectedItem) & " ", 1, 1)), CChar(Mid(CStr(CmbElectrico.SelectedItem) & " ", 1, 1)), CChar(Mid(CStr(CmbRines.SelectedItem) & " ", 1, 1)), _
+                CChar(Mid(CStr(CmbAcumulador.SelectedItem) & " ", 1, 1)), CChar(Mid(CStr(CmbLlantas.SelectedItem) & " ", 1, 1)), txtCarrocerias.Text, txtManija.Text, _
                 txtVestiduras.Text, txtVidrios.Text, txtEquipado.Text, txtHerramientas.Text, txtObservaciones.Text, _
                 CChar(IIf(StatusInicial = "", "N", StatusInicial)))
 
@@ -225,9 +225,9 @@ Public Class FrmResguardos
                 ' The custody log statement is built before the update and passed first to
                 ' Modifica_Resguardo. An unset StatusInicial falls back to "M" in this branch.
                 StrQueja = Inserta_Bitacora_Resguardo(txtNumEcon.Text)
-                Vehiculo = Actualiza_Resguardo(txtNumEcon.Text, CmbEmpleado.SelectedValue, Dep, dtpFechaRes.Value, CDbl(txtkm.Text), CChar(Mid(CStr(CmbMotor.SelectedItem), 1, 1)), _
-                CChar(Mid(CStr(CmbFrenos.SelectedItem), 1, 1)), CChar(Mid(CStr(CmbSuspen.SelectedItem), 1, 1)), CChar(Mid(CStr(CmbElectrico.SelectedItem), 1, 1)), _
-                CChar(Mid(CStr(CmbRines.SelectedItem), 1, 1)), CChar(Mid(CStr(CmbAcumulador.SelectedItem), 1, 1)), CChar(Mid(CStr(CmbLlantas.SelectedItem), 1, 1)), _
+                Vehiculo = Actualiza_Resguardo(txtNumEcon.Text, CmbEmpleado.SelectedValue, Dep, dtpFechaRes.Value, CDbl(txtkm.Text), CChar(Mid(CStr(CmbMotor.SelectedItem) & " ", 1, 1)), _
+                CChar(Mid(CStr(CmbFrenos.SelectedItem) & " ", 1, 1)), CChar(Mid(CStr(CmbSuspen.SelectedItem) & " ", 1, 1)), CChar(Mid(CStr(CmbElectrico.SelectedItem) & " ", 1, 1)), _
+                CChar(Mid(CStr(CmbRines.SelectedItem) & " ", 1, 1)), CChar(Mid(CStr(CmbAcumulador.SelectedItem) & " ", 1, 1)), CChar(Mid(CStr(CmbLlantas.SelectedItem) & " ", 1, 1)), _
                 txtCarrocerias.Text, txtManija.Text, txtVestiduras.Text, txtVidrios.Text, txtEquipado.Text, txtHerramientas.Text, _
                 txtObservaciones.Text, CChar(IIf(StatusInicial = "", "M", StatusInicial)))
 
