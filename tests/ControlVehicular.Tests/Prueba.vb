@@ -19,7 +19,8 @@ Public Module Prueba
                 Cmd.ExecuteNonQuery()
             End Using
         End Using
-        GuardarRuta(Carpeta, "BDControlVehic.mdb")
+        sRuta = Carpeta
+        sBase = "BDControlVehic.mdb"
         Assert.IsTrue(EstablecerConexion(Archivo, sPassword))
         ObtieneDep()
         Login = "ADMIN"
@@ -35,17 +36,11 @@ Public Module Prueba
     End Function
 
     Public Function Valor(ByVal Sql As String) As Object
-        Using Cn As New OleDbConnection(Conectar)
-            Cn.Open()
-            Return New OleDbCommand(Sql, Cn).ExecuteScalar()
-        End Using
+        Return Obtiene_Valor(Sql)
     End Function
 
     Public Sub Ejecuta(ByVal Sql As String)
-        Using Cn As New OleDbConnection(Conectar)
-            Cn.Open()
-            Call New OleDbCommand(Sql, Cn).ExecuteNonQuery()
-        End Using
+        Assert.IsTrue(Ejecuta_Transaccion(Sql), Sql)
     End Sub
 
     ' Llama un metodo (publico o privado) de la forma, como lo hace su evento
