@@ -10,8 +10,9 @@ Public Class FrmSolicitudTransferencia
 
     Private Sub BtnGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGuardar.Click
         Dim Log As String
-        ' The audit text is built before saving and passed along with the list.
-        Log = Bitacora_Detalle(Login, Sesion, Date.Now, "Generó lista de Vehiculos en solicitud para la cédula de transferencia: " + TxtCedula.Text)
+        ' The audit text is built before saving and passed along with the list. It names the cédula
+        ' of the box (de transferencia, or de baja in FrmSolicitudBaja).
+        Log = Bitacora_Detalle(Login, Sesion, Date.Now, "Generó lista de Vehiculos en solicitud para la " + LCase(GpBoxCedulaAlta.Text) + ": " + TxtCedula.Text)
         If GuardarSolicitudTransferencia(LvSolicitudTransferencia, TxtCedula.Text, Log) Then
             ' The list is cleared only on success, so a failed save keeps the rows for another
             ' try.

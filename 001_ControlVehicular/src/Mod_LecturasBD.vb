@@ -126,10 +126,11 @@ Partial Module Mod_LecturasBD
         GetTitulo2 = Obtiene_Valor("Select TituloArea From Cat_Encabezado") & ""
     End Function
 
-    ' Llena la lista con el resultado de la consulta, una columna por subelemento
-    Public Sub Llenar_Lista(ByVal Lista As ListView, ByVal Sql As String)
+    ' Llena la lista con el resultado de la consulta (valores como parametros ?), una columna por subelemento
+    Public Sub Llenar_Lista(ByVal Lista As ListView, ByVal Sql As String, ByVal ParamArray Valores() As Object)
         Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand(Sql, Conexion)
+        Dim Comando As OleDbCommand = Instruccion(Sql, Valores)
+        Comando.Connection = Conexion
         Dim Lector As OleDbDataReader
         Dim Elemento As ListViewItem
         Lista.View = View.Details
