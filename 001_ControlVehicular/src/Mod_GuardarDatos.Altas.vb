@@ -18,30 +18,8 @@ Partial Module Mod_GuardarDatos
 
     ' Graba el vehiculo, su resguardo y la bitacora, y avanza el contador de economicos de la clave
     Public Function Graba_Vehiculo(ByVal InsertVehiculo As String, ByVal InsertResguardo As String, ByVal InstruccionBitacora As String, ByVal ClaveNoEconomico As String) As Boolean
-        Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As OleDbCommand
-        Dim Transaccion As OleDbTransaction
-        Try
-            Conexion.Open()
-            Transaccion = Conexion.BeginTransaction
-            Comando = Conexion.CreateCommand
-            Comando.Transaction = Transaccion
-            For Each Sql As String In New String() {InsertVehiculo, InsertResguardo, InstruccionBitacora}
-                Comando.CommandText = Sql
-                Comando.ExecuteNonQuery()
-            Next
-            Comando.CommandText = "Update Tbl_NoEconomicos Set UltimoNumero=UltimoNumero+1 Where Clave=?"
-            Comando.Parameters.AddWithValue("?", ClaveNoEconomico)
-            Comando.ExecuteNonQuery()
-            Transaccion.Commit()
-            Graba_Vehiculo = True
-        Catch Er As OleDbException
-            If Transaccion IsNot Nothing Then Transaccion.Rollback()
-            MsgBox("No se pudo guardar la información: " & Er.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
-            Graba_Vehiculo = False
-        Finally
-            Conexion.Close()
-        End Try
+        Graba_Vehiculo = Ejecuta_Transaccion(InsertVehiculo, InsertResguardo, InstruccionBitacora, _
+            Instruccion("Update Tbl_NoEconomicos Set UltimoNumero=UltimoNumero+1 Where Clave=?", ClaveNoEconomico))
     End Function
 
 End Module

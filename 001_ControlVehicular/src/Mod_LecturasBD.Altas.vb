@@ -16,17 +16,7 @@ Partial Module Mod_LecturasBD
 
     ' Siguiente numero economico de la clave (dependencia, año y tipo de cedula); 0 si no hay contador
     Public Function Obtiene_NoEconomico(ByVal Clave As String) As Integer
-        Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand("Select UltimoNumero From Tbl_NoEconomicos Where Clave=?", Conexion)
-        Comando.Parameters.AddWithValue("?", Clave)
-        Try
-            Conexion.Open()
-            Obtiene_NoEconomico = Val(Comando.ExecuteScalar() & "")
-        Catch Er As OleDbException
-            MsgBox(Er.ToString)
-        Finally
-            Conexion.Close()
-        End Try
+        Obtiene_NoEconomico = Val(Obtiene_Valor("Select UltimoNumero From Tbl_NoEconomicos Where Clave=?", Clave) & "")
     End Function
 
     ' Titular de la dependencia y jefe de la UAA
