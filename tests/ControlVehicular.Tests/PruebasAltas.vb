@@ -1,0 +1,97 @@
+<TestFixture>
+Public Class PruebasAltas
+
+    ' Cedula de alta de dependencia 00012, año 2008, tipo 1, numero 1, con su contador de economicos
+    Private Const Cedula As String = "00012200811"
+
+    <SetUp>
+    Public Sub Inicia()
+        NuevaBase()
+        Ejecuta("Insert Into Tbl_CedulaAlta(Id_Cedula,Cve_Dep,YearGenerado,NoCedula,Fecha_Mov,Status,Observaciones,Tipo) Values('" & Cedula & "','00012',2008,1,#03/15/2008#,'D','-','D')")
+        Ejecuta(Mod_InstruccionSQL.IniciaContadorAnual("0001220081", 1, "Cedula"))
+    End Sub
+
+    ' La forma como la abre Inicializa_Alta, mostrada sin esperar para que la prueba la use
+    Private Function Altas() As FrmAltas
+        Dim F As New FrmAltas
+        F.TxtDependencia.Text = NombreDep
+        F.TxtCedula.Text = Cedula
+        F.DtFechaCedula.Value = #3/15/2008#
+        F.Show()
+        Return F
+    End Function
+
+    ' Captura un vehiculo con los datos obligatorios, eligiendo marca, linea y empleado como el usuario
+    Private Sub Captura(ByVal F As FrmAltas, ByVal Serie As String)
+        F.TxtSerie.Text = Serie
+        F.TxtMotor.Text = "M-" & Serie
+        F.TxtColor.Text = "BLANCO"
+        F.TxtPlacas.Text = "ABC123"
+        F.TxtFactura.Text = "F-1"
+        F.TxtImporte.Text = "150000"
+        F.TxtKilometrajeInicial.Text = "10"
+        F.CmbMarca.SelectedValue = 1
+        Clic(F, "CmbMarca_SelectionChangeCommitted")
+        F.CmbLinea.SelectedValue = 1
+        Clic(F, "CmbLinea_SelectionChangeCommitted")
+        F.CmbEmpleado.SelectedValue = 1
+        Clic(F, "CmbEmpleado_SelectionChangeCommitted")
+        Clic(F, "MnuGuardar_Click")
+    End Sub
+
+    <Test>
+    Public Sub InicializaAltaAbreLaCapturaConLaCedulaYSusCatalogos()
+        Dim Vistos As New List(Of String)
+        Dialogos("FrmAltas") = Sub(Forma As Form)
+                                   Dim F As FrmAltas = Forma
+                                   F.CmbMarca.SelectedValue = 1
+                                   Clic(F, "CmbMarca_SelectionChangeCommitted")
+                                   F.CmbLinea.SelectedValue = 1
+                                   Clic(F, "CmbLinea_SelectionChangeCommitted")
+                                   F.CmbEmpleado.SelectedValue = 1
+                                   Clic(F, "CmbEmpleado_SelectionChangeCommitted")
+                                   Vistos.AddRange({F.TxtDependencia.Text, F.TxtCedula.Text, F.DtFechaCedula.Value.ToString("yyyy-MM-dd"), F.ChkTipoCedula.Checked.ToString(), _
+                                                    F.TxtTitular.Text, F.CmbLinea.Text, F.CmbTipo.Text, F.TxtPuesto.Text, F.TxtRFC.Text, F.TxtUbicacion.Text, F.LblArea.Text})
+                               End Sub
+        Inicializa_Alta(NombreDep, Cedula, #3/15/2008#, "P"c)
+
+        Assert.AreEqual({"SECRETARIA DE ADMINISTRACION", Cedula, "2008-03-15", "True", "LIC. MARIA GARCIA MORALES", "TSURU", "SEDAN", _
+                         "JEFE DE RECURSOS MATERIALES", "PELJ800101AB1", "000120000000000", "SECRETARIA DE ADMINISTRACION"}, Vistos.ToArray())
+    End Sub
+
+    <Test>
+    Public Sub GuardarDaElSiguienteEconomicoConResguardoYBitacoraYLimpiaLaForma()
+        Dim F As FrmAltas = Altas()
+        Captura(F, "SERIE1")
+        Assert.AreEqual("", F.TxtSerie.Text)
+        F.RbMotorM.Checked = True
+        F.RbFrenosM.Checked = True
+        F.RbSuspAmortM.Checked = True
+        F.RbSistElectR.Checked = True
+        Captura(F, "SERIE2")
+        F.Close()
+
+        Assert.AreEqual({"Alta del Vehículo con No. Economico : 00012081001", "Alta del Vehículo con No. Economico : 00012081002"}, Mensajes.ToArray())
+        Assert.AreEqual(3, Valor("Select UltimoNumero From Tbl_NoEconomicos Where Clave='0001220081'"))
+        Assert.AreEqual("SERIE1|1|1|1|B|R|000120000000000", Valor("Select Serie || '|' || Cve_Marca || '|' || Cve_Linea || '|' || Cve_Tipo || '|' || EstadoFisico || '|' || TipMov || '|' || Cve_Area From Tbl_Vehiculos Where No_Economico='00012081001'"))
+        Assert.AreEqual("M", Valor("Select EstadoFisico From Tbl_Vehiculos Where No_Economico='00012081002'"))
+        Assert.AreEqual("1|00012|P|M", Valor("Select Id_Empleado || '|' || CveDep || '|' || Status || '|' || Edo_Motor From Tbl_Resguardo Where No_Economico='00012081002'"))
+        Assert.AreEqual(2, Valor("Select Count(*) From Tbl_DetalleBitacora Where DescripcionMov Like 'Alta Economico: 0001208100%'"))
+    End Sub
+
+    <Test>
+    Public Sub UnaSerieRepetidaOUnCampoVacioNoSeGuardan()
+        Dim F As FrmAltas = Altas()
+        Captura(F, "SERIE1")
+        Captura(F, "serie1")
+        F.TxtSerie.Text = "SERIE3"
+        F.TxtMotor.Text = ""
+        Clic(F, "MnuGuardar_Click")
+        F.Close()
+
+        Assert.AreEqual({"Alta del Vehículo con No. Economico : 00012081001", "El No. de Serie ya existe", "Escriba los Datos del Motor"}, Mensajes.ToArray())
+        Assert.AreEqual(1, Valor("Select Count(*) From Tbl_Vehiculos"))
+        Assert.AreEqual(2, Valor("Select UltimoNumero From Tbl_NoEconomicos"))
+    End Sub
+
+End Class
