@@ -40,7 +40,7 @@ Public Class PruebasAltas
     End Sub
 
     <Test>
-    Public Sub InicializaAltaAbreLaCapturaConLaCedulaYSusCatalogos()
+    Public Sub AceptarEnCapturarDatosAbreLaCapturaConLaCedulaYSusCatalogos()
         Dim Vistos As New List(Of String)
         Dialogos("FrmAltas") = Sub(Forma As Form)
                                    Dim F As FrmAltas = Forma
@@ -53,9 +53,14 @@ Public Class PruebasAltas
                                    Vistos.AddRange({F.TxtDependencia.Text, F.TxtCedula.Text, F.DtFechaCedula.Value.ToString("yyyy-MM-dd"), F.ChkTipoCedula.Checked.ToString(), _
                                                     F.TxtTitular.Text, F.CmbLinea.Text, F.CmbTipo.Text, F.TxtPuesto.Text, F.TxtRFC.Text, F.TxtUbicacion.Text, F.LblArea.Text})
                                End Sub
-        Inicializa_Alta(NombreDep, Cedula, #3/15/2008#, "P"c)
+        Dim Lista As New FrmSeleccionarCedulaAlta
+        Lista.Show()
+        Lista.BtnDependencia.Checked = True
+        Lista.ListViewCedula.Items(0).Selected = True
+        Clic(Lista, "CmdAceptar_Click")
+        Lista.Close()
 
-        Assert.AreEqual({"SECRETARIA DE ADMINISTRACION", Cedula, "2008-03-15", "True", "LIC. MARIA GARCIA MORALES", "TSURU", "SEDAN", _
+        Assert.AreEqual({"SECRETARIA DE ADMINISTRACION", Cedula, "2008-03-15", "False", "LIC. MARIA GARCIA MORALES", "TSURU", "SEDAN", _
                          "JEFE DE RECURSOS MATERIALES", "PELJ800101AB1", "000120000000000", "SECRETARIA DE ADMINISTRACION"}, Vistos.ToArray())
     End Sub
 
@@ -92,6 +97,24 @@ Public Class PruebasAltas
         Assert.AreEqual({"Alta del Vehículo con No. Economico : 00012081001", "El No. de Serie ya existe", "Escriba los Datos del Motor"}, Mensajes.ToArray())
         Assert.AreEqual(1, Valor("Select Count(*) From Tbl_Vehiculos"))
         Assert.AreEqual(2, Valor("Select UltimoNumero From Tbl_NoEconomicos"))
+    End Sub
+
+    <Test>
+    Public Sub AgregarTransPasaLosVehiculosTemporalesALaCedula()
+        Ejecuta("Update Tbl_CedulaAlta Set Status='S', Tipo='P'")
+        Ejecuta("Insert Into Tmp_Vehiculos(Id_Cedula,No_Economico,Serie,TipMov) Values('X','00013081001','T1','E'), ('X','00013081002','T2','E')")
+        Dim F As New FrmSeleccionarCedulaAlta
+        F.Show()
+        F.ListViewCedula.Items(0).Selected = True
+        Clic(F, "BtnAgregarTrans_Click")
+        Clic(F, "BtnAgregarTrans_Click")
+        F.Close()
+
+        Assert.AreEqual({"Alta de Vehículos por Transferencia", "No existen registros para agregar"}, Mensajes.ToArray())
+        Assert.AreEqual(2, Valor("Select Count(*) From Tbl_Vehiculos Where Id_Cedula='" & Cedula & "' And Cve_Area='000120000000000' And TipMov='A' And Historial='Alta por Transferencia'"))
+        Assert.AreEqual("P", Valor("Select Status From Tbl_CedulaAlta"))
+        Assert.AreEqual(0, Valor("Select Count(*) From Tmp_Vehiculos"))
+        Assert.AreEqual(1, Valor("Select Count(*) From Tbl_DetalleBitacora Where DescripcionMov Like '%00013081001,00013081002,'"))
     End Sub
 
 End Class
