@@ -5,13 +5,6 @@ Imports System.Data.OleDb
 Partial Module Mod_LecturasBD
 
     ''' <summary>
-    ''' Tipo de la cédula de alta del vehículo: "P" Patrimonio o "D" Dependencia.
-    ''' </summary>
-    Public Function ObtenerTipoVehiculo(ByVal NoEconomico As String) As Char
-        ObtenerTipoVehiculo = Obtiene_Valor("Select c.Tipo From Tbl_Vehiculos v Inner Join Tbl_CedulaAlta c On c.Id_Cedula=v.Id_Cedula Where v.No_Economico=?", NoEconomico) & ""
-    End Function
-
-    ''' <summary>
     ''' Nombres de los titulares de la dependencia y de la UAA.
     ''' </summary>
     Public Sub Cargar_DatosDep(ByVal Forma As FrmResguardos)
