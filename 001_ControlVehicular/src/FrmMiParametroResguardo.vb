@@ -14,8 +14,9 @@ Public Class FrmMiParametroResguardo
 
     Private Sub BtnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
         TxtMiParametroResguardo.Text = ""
-        ' Hidden rather than closed so the caller can still read the formula text.
-        Me.Hide()
+        ' Hidden rather than closed so the caller can still read the formula text (through
+        ' DialogResult: under Mono, Hide would leave the caller disabled).
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
     Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
@@ -58,7 +59,7 @@ Public Class FrmMiParametroResguardo
                 TxtMiParametroResguardo.Text = "{RptResguardo.Fecha_Resguardo} In (# " & Format(DtpFec_Inicial.Value.Date, "MM/dd/yyyy") & " #) To (# " & Format(DtpFec_Final.Value.Date, "MM/dd/yyyy") & " #)"
         End Select
         bResguardo = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
