@@ -19,7 +19,8 @@ Public Module Prueba
                 Cmd.ExecuteNonQuery()
             End Using
         End Using
-        GuardarRuta(Carpeta, "BDControlVehic.mdb")
+        sRuta = Carpeta
+        sBase = "BDControlVehic.mdb"
         Assert.IsTrue(EstablecerConexion(Archivo, sPassword))
         ObtieneDep()
         Login = "ADMIN"
@@ -57,8 +58,8 @@ Public Module Prueba
     End Sub
 
     Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
-        ' La mas reciente primero: un mensaje abierto desde un dialogo modal se cierra antes que el dialogo
-        For Each Forma As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+        ' La ultima forma abierta es la que espera respuesta
+        For Each Forma As Form In Enumerable.Reverse(Application.OpenForms.Cast(Of Form)().ToList())
             If Not Forma.Modal OrElse Not Forma.Visible Then Continue For
             If Forma.GetType().Name = "MessageBoxForm" Then
                 Mensajes.Add(Forma.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Forma))
