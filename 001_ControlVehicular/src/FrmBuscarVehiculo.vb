@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On 
 ''' <summary>
-''' Hidden rather than closed, so the caller can read pubSeleccionar and the selected row
-''' afterwards.
+''' Hidden rather than closed (DialogResult ends ShowDialog and hides the form; under Mono, Hide would
+''' leave the caller disabled), so the caller can read pubSeleccionar and the selected row afterwards.
 ''' </summary>
 Public Class FrmBuscarVehiculo
 
@@ -35,16 +35,16 @@ Public Class FrmBuscarVehiculo
     End Sub
 
     Private Sub BtnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub BtnSeleccionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSeleccionar.Click
         pubSeleccionar = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
     Private Sub lvwVehiculos_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwVehiculos.DoubleClick
         pubSeleccionar = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
 End Class

@@ -59,10 +59,10 @@ Public Class FrmModificarNoPlaca
         ' passed together.
         If Graba_VehiculoAct(sqlinst, sqlActual, sqlSeg) Then
             MessageBox.Show("Actualización del Vehículo con No. Económico : " & TxtEconomico.Text & Chr(13) & "RECUERDE!... ESTA ACTUALIZACION DEBE ENVIARSE A LA DIRECCION DE PATRIMONIO VIA INTERNET, MEDIANTE SISTEMA", "FALTA COMPLETAR PROCESO", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ' pbAceptar tells the caller the save succeeded. Close keeps the modal form for it to read
-            ' (Hide after the message above leaves the caller disabled under Mono).
+            ' pbAceptar tells the caller the save succeeded; DialogResult hides the form and keeps it for
+            ' the caller to read (under Mono, Hide would leave the caller disabled).
             pbAceptar = True
-            Me.Close()
+            Me.DialogResult = DialogResult.OK
         Else
             MessageBox.Show("No se pudo Actualizar el Registro")
         End If
