@@ -483,7 +483,14 @@ Public Class FrmCrearCedulas
     Private Sub RbPatrimonio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
    Handles RbPatrimonio.Click
 
-        ClaseCedula = "A"
+        ' Patrimonio also serves Baja and Transferencia, so the class follows the class radio.
+        If RbBaja.Checked Then
+            ClaseCedula = "B"
+        ElseIf RbTransferencia.Checked Then
+            ClaseCedula = "T"
+        Else
+            ClaseCedula = "A"
+        End If
         Inicializa_Campos()
     End Sub
 
