@@ -43,45 +43,4 @@ Partial Module Mod_LecturasBD
         End Try
     End Sub
 
-    ' Llena el combo (o la lista) segun su nombre con su catalogo: valor de la primera columna, texto de la ultima
-    Public Sub Selecciona_Combo(ByVal Combo As ListControl)
-        Dim Conexion As New OleDbConnection(Conectar)
-        Dim Adaptador As New OleDbDataAdapter
-        Dim Datos As New DataSet
-        Dim Sql As String = ""
-        Select Case Combo.Name
-            Case "CmbEjercicio"
-                ' Los años de ejercicio, del actual hacia atras
-                Datos.Tables.Add(Combo.Name).Columns.Add("Ejercicio")
-                For Anio As Integer = Today.Year To 2000 Step -1
-                    Datos.Tables(0).Rows.Add(CStr(Anio))
-                Next
-            Case "CmbDepReceptora"
-                Sql = "Select Cve_Dep,Descripcion_Dep From Cat_Dependencias Order By Descripcion_Dep"
-            Case "CmbTipoBaja"
-                Sql = "Select Cve_TipoBaja,Descripcion_TipoBaja From Cat_TipoBaja"
-        End Select
-        Try
-            If Sql <> "" Then
-                Conexion.Open()
-                Adaptador.SelectCommand = New OleDbCommand(Sql, Conexion)
-                Adaptador.Fill(Datos, Combo.Name)
-            End If
-            With Datos.Tables(0)
-                Combo.ValueMember = .Columns(0).ColumnName
-                Combo.DisplayMember = .Columns(.Columns.Count - 1).ColumnName
-            End With
-            Combo.DataSource = Datos.Tables(0)
-        Catch Er As OleDbException
-            MsgBox(Er.ToString)
-        Finally
-            Conexion.Close()
-        End Try
-    End Sub
-
-    ' Verdadero si la consulta regresa algun registro
-    Public Function Si_ExisteRegistro(ByVal Sql As String) As Boolean
-        Si_ExisteRegistro = Obtiene_Valor(Sql) IsNot Nothing
-    End Function
-
 End Module
