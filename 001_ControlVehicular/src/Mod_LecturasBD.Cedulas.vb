@@ -11,29 +11,18 @@ Partial Module Mod_LecturasBD
 
     ' Siguiente número de cédula del año para la clase (A, B o T) y, en las altas, para el tipo (D o P)
     Public Function ObtenerNoCedula(ByVal Ejercicio As String, ByVal Clase As Char, ByVal Tipo As Char) As Integer
-        Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand("Select Max(NoCedula) From Tbl_Cedula" & Choose(InStr("ABT", Clase), "Alta", "Baja", "Transferencia") & _
-            " Where YearGenerado=? And Tipo=?", Conexion)
-        Comando.Parameters.AddWithValue("?", Val(Ejercicio))
-        Comando.Parameters.AddWithValue("?", CStr(Tipo))
-        Try
-            Conexion.Open()
-            ObtenerNoCedula = Val(Comando.ExecuteScalar() & "") + 1
-        Catch Er As OleDbException
-            MsgBox(Er.ToString)
-        Finally
-            Conexion.Close()
-        End Try
+        ObtenerNoCedula = Val(Obtiene_Valor("Select Max(NoCedula) From Tbl_Cedula" & Choose(InStr("ABT", Clase), "Alta", "Baja", "Transferencia") & _
+            " Where YearGenerado=? And Tipo=?", Val(Ejercicio), CStr(Tipo)) & "") + 1
     End Function
 
     ' Abre la cédula en FrmCrearCedulas para modificarla
     Public Sub Obtiene_DatosCedula(ByVal IdCedula As String, ByVal Clase As Char)
         Dim Forma As New FrmCrearCedulas
         Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand("Select * From Tbl_Cedula" & Choose(InStr("ABT", Clase), "Alta", "Baja", "Transferencia") & _
-            " Where Id_Cedula=?", Conexion)
+        Dim Comando As OleDbCommand = Instruccion("Select * From Tbl_Cedula" & Choose(InStr("ABT", Clase), "Alta", "Baja", "Transferencia") & _
+            " Where Id_Cedula=?", IdCedula)
         Dim Lector As OleDbDataReader
-        Comando.Parameters.AddWithValue("?", IdCedula)
+        Comando.Connection = Conexion
         Try
             Conexion.Open()
             Lector = Comando.ExecuteReader()
@@ -46,7 +35,7 @@ Partial Module Mod_LecturasBD
                     .LblNoCedula.Text = Lector("Id_Cedula")
                     .TxtNoCedula.Text = Lector("NoCedula") & ""
                     Selecciona_Combo(.CmbEjercicio)
-                    .CmbEjercicio.SelectedValue = Lector("YearGenerado") & ""
+                    .CmbEjercicio.SelectedItem = Lector("YearGenerado") & ""
                     .DtFecha.Value = Lector("Fecha_Mov")
                     .TxtDescripcion.Text = Lector("Observaciones") & ""
                     .TxtNombreR.Text = Lector("NombreResponsable") & ""
