@@ -58,7 +58,8 @@ Public Module Prueba
     End Sub
 
     Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
-        For Each Forma As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+        ' La ultima forma abierta primero: el aviso de una forma modal se cierra antes que ella
+        For Each Forma As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
             If Not Forma.Modal OrElse Not Forma.Visible Then Continue For
             If Forma.GetType().Name = "MessageBoxForm" Then
                 Mensajes.Add(Forma.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Forma))
