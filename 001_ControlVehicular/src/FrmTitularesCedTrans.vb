@@ -53,8 +53,9 @@ Partial Public Class FrmTitularesCedTrans
         ' either shows only the generic message.
         If Graba_TitularesTrans(Instruccion_SQL, Instruccion_Bitacora) = True Then
             MessageBox.Show("Registro de Titulares Cédula de Transferencia : " & Cedula, "Proceso Completo", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ' Hides rather than closes, so the instance and its fields remain for the caller.
-            Me.Hide()
+            ' Hides rather than closes, so the instance and its fields remain for the caller
+            ' (through DialogResult: under Mono, Hide would leave the caller disabled).
+            Me.DialogResult = DialogResult.OK
         Else
             MessageBox.Show("No se pudo Actualizar el Registro")
         End If
