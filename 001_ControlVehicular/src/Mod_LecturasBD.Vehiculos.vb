@@ -22,8 +22,8 @@ Partial Module Mod_LecturasBD
                 Conexion.Open()
                 Lector = Comando.ExecuteReader()
                 If Lector.Read() Then
-                    LlenarCombo(.CmbLinea, "Select Cve_Linea,Descripcion_Lin From Cat_VehLinea Where Marca=" & Lector("Cve_Marca") & " Order By Descripcion_Lin", "Cat_VehLinea")
-                    LlenarCombo(.CmbTipo, "Select Cve_Tipo,Descripcion_Tipo From Cat_VehTipo Where Linea=" & Lector("Cve_Linea") & " Order By Descripcion_Tipo", "Cat_VehTipo")
+                    LlenarCombo(.CmbLinea, "Select Cve_Linea,Descripcion_Lin From Cat_VehLinea Where Marca=? Order By Descripcion_Lin", "Cat_VehLinea", Lector("Cve_Marca"))
+                    LlenarCombo(.CmbTipo, "Select Cve_Tipo,Descripcion_Tipo From Cat_VehTipo Where Linea=? Order By Descripcion_Tipo", "Cat_VehTipo", Lector("Cve_Linea"))
                     .CmbMarca.SelectedValue = Lector("Cve_Marca")
                     .CmbLinea.SelectedValue = Lector("Cve_Linea")
                     .CmbTipo.SelectedValue = Lector("Cve_Tipo")

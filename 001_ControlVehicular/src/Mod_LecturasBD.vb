@@ -62,15 +62,17 @@ Partial Module Mod_LecturasBD
     End Sub
 
     ''' <summary>
-    ''' Enlaza el control a la tabla que da Sql: la primera columna es el valor, la segunda el texto.
+    ''' Enlaza el control a la tabla que da Sql (con sus valores como parametros ?): la primera columna
+    ''' es el valor, la segunda el texto.
     ''' </summary>
-    Public Sub LlenarCombo(ByVal Combo As ListControl, ByVal Sql As String, ByVal Tabla As String)
+    Public Sub LlenarCombo(ByVal Combo As ListControl, ByVal Sql As String, ByVal Tabla As String, ByVal ParamArray Valores() As Object)
         Dim Conexion As New OleDbConnection(Conectar)
         Dim Adaptador As New OleDbDataAdapter
         Dim Datos As New DataSet
         Try
             Conexion.Open()
-            Adaptador.SelectCommand = New OleDbCommand(Sql, Conexion)
+            Adaptador.SelectCommand = Instruccion(Sql, Valores)
+            Adaptador.SelectCommand.Connection = Conexion
             Adaptador.Fill(Datos, Tabla)
             Conexion.Close()
             ' Los miembros van antes del origen, para que los eventos de cambio que dispara el enlace
