@@ -27,6 +27,10 @@ Public Class PruebasAcceso
         Assert.IsTrue(Principal.MnuCrearCedulas.Enabled)
         Assert.IsTrue(Principal.MnuConfiguarEncabezado.Enabled)
 
+        ' Cerrar Sesion escribe el fin de la sesion antes de pedir otro acceso
+        Clic(Principal, "MnuCerrarSesion_Click")
+        Assert.IsInstanceOf(Of Date)(Valor("Select HoraFinal From Tbl_BitacoraMovimiento Where Usuario='ADMIN' And IdSesion=1"))
+
         ' Con permisos parciales solo sus opciones quedan habilitadas
         HabilitaOpciones(Principal, ",0,00,000,")
         Assert.IsTrue(Principal.MnuCrearCedulas.Enabled)
