@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.Data.OleDb
 
 Partial Module Mod_LecturasBD
 
@@ -21,45 +20,17 @@ Partial Module Mod_LecturasBD
 
     ' Titular de la dependencia y jefe de la UAA
     Public Sub ObtieneTitulares(ByVal Forma As FrmAltas)
-        Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand("Select * From Cat_Titulares", Conexion)
-        Dim Lector As OleDbDataReader
-        Try
-            Conexion.Open()
-            Lector = Comando.ExecuteReader()
-            If Lector.Read() Then
-                Forma.TxtTitular.Text = Trim(Lector("Profesion_TitularDep") & " " & Lector("Nom_TitularDep") & " " & Lector("App_TitularDep") & " " & Lector("Apm_TitularDep"))
-                Forma.TxtJefe.Text = Trim(Lector("Profesion_TitularUaa") & " " & Lector("Nom_TitularUaa") & " " & Lector("App_TitularUaa") & " " & Lector("Apm_TitularUaa"))
-            End If
-            Lector.Close()
-        Catch Er As OleDbException
-            MsgBox(Er.ToString)
-        Finally
-            Conexion.Close()
-        End Try
+        Forma.TxtTitular.Text = Nombre_Titular("Dep")
+        Forma.TxtJefe.Text = Nombre_Titular("Uaa")
     End Sub
 
     ' Puesto, RFC y area del empleado que resguarda; la clave del area queda en TxtUbicacion
     Public Sub ObtieneEmpleado(ByVal Forma As FrmAltas, ByVal IdEmpleado As Integer)
-        Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand("Select P.Puesto, P.RFC, P.Cve_Area, A.Descripcion_Area From Cat_Personal P Left Join Cat_Areas A On P.Cve_Area=A.Cve_Area Where P.Id_Empleado=?", Conexion)
-        Dim Lector As OleDbDataReader
-        Comando.Parameters.AddWithValue("?", IdEmpleado)
-        Try
-            Conexion.Open()
-            Lector = Comando.ExecuteReader()
-            If Lector.Read() Then
-                Forma.TxtPuesto.Text = Lector("Puesto") & ""
-                Forma.TxtRFC.Text = Lector("RFC") & ""
-                Forma.TxtUbicacion.Text = Lector("Cve_Area") & ""
-                Forma.LblArea.Text = Lector("Descripcion_Area") & ""
-            End If
-            Lector.Close()
-        Catch Er As OleDbException
-            MsgBox(Er.ToString)
-        Finally
-            Conexion.Close()
-        End Try
+        Dim Datos() As String = Datos_Empleado(IdEmpleado)
+        Forma.TxtRFC.Text = Datos(0)
+        Forma.TxtPuesto.Text = Datos(1)
+        Forma.TxtUbicacion.Text = Datos(2)
+        Forma.LblArea.Text = Datos(3)
     End Sub
 
 End Module

@@ -8,32 +8,19 @@ Partial Module Mod_LecturasBD
     ''' Nombres de los titulares de la dependencia y de la UAA.
     ''' </summary>
     Public Sub Cargar_DatosDep(ByVal Forma As FrmResguardos)
-        Forma.txtTitularDep.Text = Obtiene_Valor("Select Profesion_TitularDep & ' ' & Nom_TitularDep & ' ' & App_TitularDep & ' ' & Apm_TitularDep From Cat_Titulares") & ""
-        Forma.txtTitularUAA.Text = Obtiene_Valor("Select Profesion_TitularUaa & ' ' & Nom_TitularUaa & ' ' & App_TitularUaa & ' ' & Apm_TitularUaa From Cat_Titulares") & ""
+        Forma.txtTitularDep.Text = Nombre_Titular("Dep")
+        Forma.txtTitularUAA.Text = Nombre_Titular("Uaa")
     End Sub
 
     ''' <summary>
     ''' RFC, puesto y área del empleado; la clave del área queda en txtUbicacion.Tag.
     ''' </summary>
     Public Sub ObtieneDatosEmpleado(ByVal Forma As FrmResguardos, ByVal IdEmpleado As Integer)
-        Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As OleDbCommand = Instruccion("Select p.RFC, p.Puesto, p.Cve_Area, a.Descripcion_Area From Cat_Personal p Left Join Cat_Areas a On a.Cve_Area=p.Cve_Area Where p.Id_Empleado=?", IdEmpleado)
-        Dim Lector As OleDbDataReader
-        Comando.Connection = Conexion
-        Try
-            Conexion.Open()
-            Lector = Comando.ExecuteReader()
-            Lector.Read()
-            Forma.txtRFC.Text = Lector("RFC") & ""
-            Forma.txtPuesto.Text = Lector("Puesto") & ""
-            Forma.txtUbicacion.Text = Lector("Descripcion_Area") & ""
-            Forma.txtUbicacion.Tag = Lector("Cve_Area") & ""
-            Lector.Close()
-        Catch Er As OleDbException
-            MsgBox(Er.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
-        Finally
-            Conexion.Close()
-        End Try
+        Dim Datos() As String = Datos_Empleado(IdEmpleado)
+        Forma.txtRFC.Text = Datos(0)
+        Forma.txtPuesto.Text = Datos(1)
+        Forma.txtUbicacion.Text = Datos(3)
+        Forma.txtUbicacion.Tag = Datos(2)
     End Sub
 
     ''' <summary>

@@ -15,8 +15,8 @@ Partial Module Mod_LecturasBD
             For Each Combo As ComboBox In New ComboBox() {.CmbMarca, .CmbClase, .CmbCapacidad, .CmbMunicipio, .CmbModelo, .CmbClasificacion, .CmbNoPuertas, .CmbNoCilindros, .CmbProveedor, .CmbEmpleado}
                 Selecciona_Combo(Combo)
             Next
-            .TxtTitular.Text = Obtiene_Valor("Select Profesion_TitularDep & ' ' & Nom_TitularDep & ' ' & App_TitularDep & ' ' & Apm_TitularDep From Cat_Titulares") & ""
-            .TxtJefe.Text = Obtiene_Valor("Select Profesion_TitularUaa & ' ' & Nom_TitularUaa & ' ' & App_TitularUaa & ' ' & Apm_TitularUaa From Cat_Titulares") & ""
+            .TxtTitular.Text = Nombre_Titular("Dep")
+            .TxtJefe.Text = Nombre_Titular("Uaa")
             .psCveDep = Dep
             Try
                 Conexion.Open()
@@ -94,25 +94,11 @@ Partial Module Mod_LecturasBD
 
     ' RFC, puesto y clave del area del empleado; LblArea deja de decir "Area" cuando existe
     Public Sub Obtiene_DatosEmpleado(ByVal Forma As FrmCambios, ByVal IdEmpleado As Integer)
-        Dim Conexion As New OleDbConnection(Conectar)
-        Dim Comando As New OleDbCommand("Select p.RFC, p.Puesto, p.Cve_Area, a.Descripcion_Area From Cat_Personal p Left Join Cat_Areas a On p.Cve_Area=a.Cve_Area Where p.Id_Empleado=?", Conexion)
-        Dim Lector As OleDbDataReader
-        Comando.Parameters.AddWithValue("?", IdEmpleado)
-        Try
-            Conexion.Open()
-            Lector = Comando.ExecuteReader()
-            If Lector.Read() Then
-                Forma.TxtRFC.Text = Lector("RFC") & ""
-                Forma.TxtPuesto.Text = Lector("Puesto") & ""
-                Forma.TxtUbicacion.Text = Lector("Cve_Area") & ""
-                Forma.LblArea.Text = Lector("Descripcion_Area") & ""
-            End If
-            Lector.Close()
-        Catch Er As OleDbException
-            MsgBox(Er.ToString)
-        Finally
-            Conexion.Close()
-        End Try
+        Dim Datos() As String = Datos_Empleado(IdEmpleado)
+        Forma.TxtRFC.Text = Datos(0)
+        Forma.TxtPuesto.Text = Datos(1)
+        Forma.TxtUbicacion.Text = Datos(2)
+        Forma.LblArea.Text = Datos(3)
     End Sub
 
     ' Vehiculos de una cedula (consulta sobre vListaVehiculos) en el orden de las columnas de la lista

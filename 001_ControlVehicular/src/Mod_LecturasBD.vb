@@ -119,6 +119,35 @@ Partial Module Mod_LecturasBD
         End Try
     End Function
 
+    ' Nombre con profesion del titular de la dependencia ("Dep") o de la UAA ("Uaa")
+    Public Function Nombre_Titular(ByVal Titular As String) As String
+        Nombre_Titular = Trim(Obtiene_Valor("Select Profesion_Titular" & Titular & " & ' ' & Nom_Titular" & Titular & " & ' ' & App_Titular" & Titular & " & ' ' & Apm_Titular" & Titular & " From Cat_Titulares") & "")
+    End Function
+
+    ' RFC, puesto, clave y nombre del area del empleado ("" si no existe)
+    Public Function Datos_Empleado(ByVal IdEmpleado As Integer) As String()
+        Dim Conexion As New OleDbConnection(Conectar)
+        Dim Comando As OleDbCommand = Instruccion("Select p.RFC, p.Puesto, p.Cve_Area, a.Descripcion_Area From Cat_Personal p Left Join Cat_Areas a On p.Cve_Area=a.Cve_Area Where p.Id_Empleado=?", IdEmpleado)
+        Dim Lector As OleDbDataReader
+        Dim Datos() As String = {"", "", "", ""}
+        Comando.Connection = Conexion
+        Try
+            Conexion.Open()
+            Lector = Comando.ExecuteReader()
+            If Lector.Read() Then
+                For i As Integer = 0 To 3
+                    Datos(i) = Lector.Item(i) & ""
+                Next
+            End If
+            Lector.Close()
+        Catch Er As OleDbException
+            MsgBox(Er.ToString)
+        Finally
+            Conexion.Close()
+        End Try
+        Datos_Empleado = Datos
+    End Function
+
     ' Titulos del encabezado de los reportes
     Public Function GetTitulo1() As String
         GetTitulo1 = Obtiene_Valor("Select TituloUnidad From Cat_Encabezado") & ""
