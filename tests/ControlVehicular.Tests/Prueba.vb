@@ -43,6 +43,17 @@ Public Module Prueba
         Assert.IsTrue(Ejecuta_Transaccion(Sql), Sql)
     End Sub
 
+    ' Corre la accion y devuelve lo que el visor de reportes mostro
+    Public Function Visor(ByVal Accion As Action) As String
+        Dim Texto As String = Nothing
+        Dialogos("FrmReportes") = Sub(F As Form)
+                                      Texto = CType(F, FrmReportes).CrwVistaPreliminar.Text
+                                      F.Close()
+                                  End Sub
+        Accion()
+        Return Texto
+    End Function
+
     ' Llama un metodo (publico o privado) de la forma, como lo hace su evento
     Public Function Invoca(ByVal Objeto As Object, ByVal Metodo As String, ByVal ParamArray Argumentos() As Object) As Object
         Dim Info = Objeto.GetType().GetMethod(Metodo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)

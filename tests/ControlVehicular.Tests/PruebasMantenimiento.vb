@@ -123,7 +123,6 @@ Public Class PruebasMantenimiento
 
     <Test>
     Public Sub ElReporteDeMantenimientoLlevaLasOpcionesDelDialogo()
-        Dim Texto As String = Nothing
         Dim Responsable As String = Nothing
         Dialogos("FrmMiParametroMantto") = Sub(D As Form)
                                                Dim P As FrmMiParametroMantto = D
@@ -135,11 +134,7 @@ Public Class PruebasMantenimiento
                                                P.dtpFechaInicial.Value = New Date(2008, 1, 31)
                                                Clic(P, "BtnAceptar_Click")
                                            End Sub
-        Dialogos("FrmReportes") = Sub(F As Form)
-                                      Texto = CType(F, FrmReportes).CrwVistaPreliminar.Text
-                                      F.Close()
-                                  End Sub
-        Clic(New FrmMantenimiento, "mnuRptVehiculos_Click")
+        Dim Texto As String = Visor(Sub() Clic(New FrmMantenimiento, "mnuRptVehiculos_Click"))
 
         Assert.AreEqual("PEDRO RAMIREZ", Responsable)
         StringAssert.Contains(sRuta & "Mantenimiento.rpt", Texto)

@@ -6,17 +6,6 @@ Public Class PruebasReportes
         NuevaBase()
     End Sub
 
-    ' Corre la accion y devuelve lo que el visor de reportes mostro
-    Private Function Visor(ByVal Accion As Action) As String
-        Dim Texto As String = Nothing
-        Dialogos("FrmReportes") = Sub(F As Form)
-                                      Texto = CType(F, FrmReportes).CrwVistaPreliminar.Text
-                                      F.Close()
-                                  End Sub
-        Accion()
-        Return Texto
-    End Function
-
     <Test>
     Public Sub LosReportesGeneralesAbrenElReporteDeCadaAgrupacion()
         Dim Forma As New FrmReportesGenerales

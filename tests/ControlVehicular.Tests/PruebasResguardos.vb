@@ -125,18 +125,13 @@ Public Class PruebasResguardos
 
     <Test>
     Public Sub ImprimirAbreElReporteDeResguardosConElFiltro()
-        Dim Texto As String = Nothing
         Dialogos("FrmMiParametroResguardo") = Sub(P As Form)
                                                   Dim Parametro As FrmMiParametroResguardo = P
                                                   Parametro.CmbFiltrar.SelectedIndex = 1
                                                   Parametro.CmbEmpleado.SelectedValue = 1
                                                   Clic(Parametro, "BtnAceptar_Click")
                                               End Sub
-        Dialogos("FrmReportes") = Sub(V As Form)
-                                      Texto = CType(V, FrmReportes).CrwVistaPreliminar.Text
-                                      V.Close()
-                                  End Sub
-        Clic(F, "mnuImprimir_Click")
+        Dim Texto As String = Visor(Sub() Clic(F, "mnuImprimir_Click"))
         StringAssert.Contains(sRuta & "Resguardo.rpt", Texto)
         StringAssert.Contains("Parámetro 1: " & GetTitulo2(), Texto)
         StringAssert.Contains("Fórmula de selección: {RptResguardo.Id_Empleado}=1", Texto)

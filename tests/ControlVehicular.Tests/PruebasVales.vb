@@ -20,17 +20,6 @@ Public Class PruebasVales
         Forma.Dispose()
     End Sub
 
-    ' Corre la accion y devuelve lo que el visor de reportes mostro
-    Private Function Visor(ByVal Accion As Action) As String
-        Dim Texto As String = Nothing
-        Dialogos("FrmReportes") = Sub(F As Form)
-                                      Texto = CType(F, FrmReportes).CrwVistaPreliminar.Text
-                                      F.Close()
-                                  End Sub
-        Accion()
-        Return Texto
-    End Function
-
     Private Sub Agrega(ByVal Economico As String)
         Clic(Forma, "Agregar_Click")
         Forma.TxtNo_Economico.Text = Economico
