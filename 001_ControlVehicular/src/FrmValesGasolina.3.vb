@@ -510,10 +510,10 @@ Partial Public Class FrmValesGasolina
             ' Column 0 of the grid is FolioRecibo in the SELECT built by TraesqlStringRecibos.
             lnNuevoFolioRecibo = GrdRecibos(lnRenglon, 0)
             lnNuevoSubfolio = GrdRecibos(lnRenglon, 12)
-            ' When editing, the receipt's own range must not count as a collision. Rows equal to
-            ' the current grid row's FolioRecibo, or equal to its Subfolio, are left out of the
+            ' When editing, the receipt's own range must not count as a collision. Only the row
+            ' with both the current grid row's FolioRecibo and its Subfolio is left out of the
             ' check.
-            lsStrSql = "Select * From Tbl_ValesGasolina Where Id_Factura=" & lnId_Factura & " And FolioRecibo<>" & lnNuevoFolioRecibo & " And Subfolio<> " & lnNuevoSubfolio & ""
+            lsStrSql = "Select * From Tbl_ValesGasolina Where Id_Factura=" & lnId_Factura & " And (FolioRecibo<>" & lnNuevoFolioRecibo & " Or Subfolio<> " & lnNuevoSubfolio & ")"
         End If
 
         Comando = New OleDbCommand(lsStrSql, Conexion)

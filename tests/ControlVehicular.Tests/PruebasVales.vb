@@ -140,6 +140,18 @@ Public Class PruebasVales
     End Sub
 
     <Test>
+    Public Sub ModificarUnReciboRechazaLosFoliosDeOtroRecibo()
+        Recibo(1, 5, "ECO-1", 1001, 1010)
+        Recibo(2, 5, "ECO-1", 1011, 1015)
+        Clic(Forma, "Actualizar_Click")
+        Clic(Forma, "GrdRecibos_GotFocus")
+        Clic(Forma, "Modificar_Click")
+        Captura("1001", "1012", "10.00")
+        Assert.AreEqual({"¡ El folio no. 1011 ya se encuentra registrado", "¡ El folio no. 1011 ya se encuentra registrado"}, Mensajes.ToArray())
+        Assert.AreEqual(0, Forma.LvwVales.Items.Count)
+    End Sub
+
+    <Test>
     Public Sub BuscarFiltraLosRecibosPorVehiculo()
         Recibo(1, 5, "ECO-1", 101, 110)
         Recibo(2, 5, "ECO-2", 111, 112)
