@@ -421,6 +421,7 @@ Partial Public Class FrmAltas
         Me.TxtRFC.Text = ""
         Me.TxtSerie.Text = ""
         Me.TxtUbicacion.Text = ""
+        Me.LblArea.Text = "Area"
         Me.TxtVestiduras.Text = ""
         Me.TxtVidrios.Text = ""
 

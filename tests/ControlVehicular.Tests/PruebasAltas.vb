@@ -22,7 +22,7 @@ Public Class PruebasAltas
     End Function
 
     ' Captura un vehiculo con los datos obligatorios, eligiendo marca, linea y empleado como el usuario
-    Private Sub Captura(ByVal F As FrmAltas, ByVal Serie As String)
+    Private Sub Captura(ByVal F As FrmAltas, ByVal Serie As String, Optional ByVal Empleado As Boolean = True)
         F.TxtSerie.Text = Serie
         F.TxtMotor.Text = "M-" & Serie
         F.TxtColor.Text = "BLANCO"
@@ -35,7 +35,7 @@ Public Class PruebasAltas
         F.CmbLinea.SelectedValue = 1
         Clic(F, "CmbLinea_SelectionChangeCommitted")
         F.CmbEmpleado.SelectedValue = 1
-        Clic(F, "CmbEmpleado_SelectionChangeCommitted")
+        If Empleado Then Clic(F, "CmbEmpleado_SelectionChangeCommitted")
         Clic(F, "MnuGuardar_Click")
     End Sub
 
@@ -97,6 +97,17 @@ Public Class PruebasAltas
         Assert.AreEqual({"Alta del Vehículo con No. Economico : 00012081001", "El No. de Serie ya existe", "Escriba los Datos del Motor"}, Mensajes.ToArray())
         Assert.AreEqual(1, Valor("Select Count(*) From Tbl_Vehiculos"))
         Assert.AreEqual(2, Valor("Select UltimoNumero From Tbl_NoEconomicos"))
+    End Sub
+
+    <Test>
+    Public Sub ElSiguienteVehiculoPideOtraVezElEmpleado()
+        Dim F As FrmAltas = Altas()
+        Captura(F, "SERIE1")
+        Captura(F, "SERIE2", False)
+        F.Close()
+
+        Assert.AreEqual({"Alta del Vehículo con No. Economico : 00012081001", "Seleccione el Empleado que Resguarda el Vehículo"}, Mensajes.ToArray())
+        Assert.AreEqual(1, Valor("Select Count(*) From Tbl_Vehiculos"))
     End Sub
 
     <Test>
