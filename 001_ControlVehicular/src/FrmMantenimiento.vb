@@ -137,7 +137,7 @@ Public Class FrmMantenimiento
                 Dim QryBit As String
                 Folio = ObtieneFolioMantto()
                 QrySQL = Inserta_Mantenimiento(Folio, txtNumEcon.Tag, txtDescripServicio.Text, BtnBuscarMantto.Tag, dtpFechaServicio.Value, txtNumFactura.Text, txtImporte.Text, CmbTaller.SelectedValue, txtKm.Text, IIf(rbtnPreventivo.Checked = True, "0", "1"), txtObservaciones.Text)
-                QryBit = Bitacora_Detalle(Login, Sesion, DateTime.Now(), "Agrego mantenimiento al vehiculo " & txtNumEcon.Tag & " con Folio" & txtMantto.Tag)
+                QryBit = Bitacora_Detalle(Login, Sesion, DateTime.Now(), "Agrego mantenimiento al vehiculo " & txtNumEcon.Tag & " con Folio" & Folio)
                 If GrabaMantenimiento(lvwServicios, Folio, QrySQL, QryBit) Then
                     MessageBox.Show("Alta de Mantenimiento Vehicular con exito con Folio: " & Str(Folio), "Mantenimiento Vehicular", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     HabilitarMenus(True, True, True, False, False, True, True, True, True)

@@ -76,7 +76,7 @@ Public Class PruebasMantenimiento
         Assert.AreEqual(1500.5, Valor("Select Importe From Tbl_Mantenimiento Where Cve_Mantenimiento=1 And No_Economico='21000050001' And Cve_Area='" & Area & "' And Tipo_Mantenimiento='1' And Kilometraje=12000"))
         Assert.AreEqual("1,3", Servicios(1))
         Assert.AreEqual("2", Servicios(2))
-        Assert.AreEqual(2, Valor("Select Count(*) From Tbl_DetalleBitacora Where DescripcionMov Like 'Agrego mantenimiento al vehiculo 21000050001%'"))
+        Assert.AreEqual(2, Valor("Select Count(*) From Tbl_DetalleBitacora Where DescripcionMov Like 'Agrego mantenimiento al vehiculo 21000050001 con Folio_'"))
         Assert.AreEqual("", F.txtNumEcon.Text)
     End Sub
 
