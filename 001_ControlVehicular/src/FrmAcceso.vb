@@ -123,38 +123,39 @@ Public Class FrmAcceso
 
     Private Function Examinar() As Boolean
         Dim Archivo As String
-        Dim OpenFD As New System.Windows.Forms.OpenFileDialog()
-        OpenFD.InitialDirectory = "c:\"
-        OpenFD.Filter = "mdb files (*.mdb)|*.mdb"
-        OpenFD.FilterIndex = 2
-        OpenFD.RestoreDirectory = True
-        If OpenFD.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            Archivo = OpenFD.FileName
-            If Archivo = "" Then
-                MsgBox("Seleccione un Archivo de Base de Datos", MsgBoxStyle.Critical, "Aviso del Sistema")
-                Return False
-            Else
-                Dim sBaseo As String
-                Dim sRutao As String
-                ' The file name is taken as exactly the last 18 characters of the chosen path, and
-                ' everything before it is the folder. For "C:\Datos\" plus an 18-character name,
-                ' sBaseo gets the name and sRutao gets "C:\Datos\" with its trailing backslash.
-                sBaseo = Microsoft.VisualBasic.Right(OpenFD.FileName, 18)
-                sRutao = Mid(OpenFD.FileName, 1, Len(OpenFD.FileName) - 18)
-                If GuardarRuta(sRutao, sBaseo) Then
-                    MsgBox("La Ruta de la Base de Datos se Actualizó Correctamente", MsgBoxStyle.Information, "Aviso del Sistema")
-                    Return True
-                Else
+        Using OpenFD As New System.Windows.Forms.OpenFileDialog()
+            OpenFD.InitialDirectory = "c:\"
+            OpenFD.Filter = "mdb files (*.mdb)|*.mdb"
+            OpenFD.FilterIndex = 2
+            OpenFD.RestoreDirectory = True
+            If OpenFD.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                Archivo = OpenFD.FileName
+                If Archivo = "" Then
+                    MsgBox("Seleccione un Archivo de Base de Datos", MsgBoxStyle.Critical, "Aviso del Sistema")
                     Return False
+                Else
+                    Dim sBaseo As String
+                    Dim sRutao As String
+                    ' The file name is taken as the part after the last separator of the chosen path, and
+                    ' everything before it is the folder. For "C:\Datos\" plus a file name,
+                    ' sBaseo gets the name and sRutao gets "C:\Datos\" with its trailing backslash.
+                    sBaseo = System.IO.Path.GetFileName(OpenFD.FileName)
+                    sRutao = Microsoft.VisualBasic.Left(OpenFD.FileName, Len(OpenFD.FileName) - Len(sBaseo))
+                    If GuardarRuta(sRutao, sBaseo) Then
+                        MsgBox("La Ruta de la Base de Datos se Actualizó Correctamente", MsgBoxStyle.Information, "Aviso del Sistema")
+                        Return True
+                    Else
+                        Return False
+                    End If
                 End If
+            Else
+
+                ' Nothing converts to False in a Boolean function, so cancelling the dialog reports
+                ' failure to the caller.
+                Return Nothing
+
             End If
-        Else
-
-            ' Nothing converts to False in a Boolean function, so cancelling the dialog reports
-            ' failure to the caller.
-            Return Nothing
-
-        End If
+        End Using
     End Function
 
     Private Sub BtnConfiguraRuta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConfiguraRuta.Click
