@@ -3,8 +3,8 @@ Partial Public Class FrmAltas
 
     Private Sub FrmAltas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' CmbLinea and CmbTipo are not loaded here. They are filled only when a marca and then a
-        ' línea are chosen.
+        ' CmbLinea and CmbTipo are not loaded here. They are filled when a marca is chosen, and
+        ' CmbTipo again when a línea is chosen.
         Mod_LecturasBD.Selecciona_Combo(CmbMarca)
         Mod_LecturasBD.Selecciona_Combo(CmbClase)
         Mod_LecturasBD.Selecciona_Combo(CmbCapacidad)
@@ -85,7 +85,7 @@ Partial Public Class FrmAltas
             Return "B"c
         ElseIf EstadoR.Checked = True Then
             Return "R"c
-        ElseIf EstadoM.Checked = True Then
+        Else
             Return "M"c
         End If
     End Function
@@ -447,9 +447,10 @@ Partial Public Class FrmAltas
     End Sub
 
     Private Sub CmbMarca_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbMarca.SelectionChangeCommitted
-        ' Choosing a marca reloads the líneas for it. CmbTipo keeps the types of the previous
-        ' línea until a new línea is chosen.
+        ' Choosing a marca reloads the líneas for it, and then the types for the línea now
+        ' selected.
         Mod_LecturasBD.LlenarCombo(Me.CmbLinea, "Select Cve_Linea,Descripcion_Lin From Cat_VehLinea Where Marca=" & CmbMarca.SelectedValue & " Order By Descripcion_Lin", "Cat_VehLinea")
+        Mod_LecturasBD.LlenarCombo(CmbTipo, "Select Cve_Tipo,Descripcion_Tipo From Cat_VehTipo Where Linea=" & CmbLinea.SelectedValue & " Order By Descripcion_Tipo", "Cat_VehTipo")
     End Sub
 
     Private Sub CmbLinea_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbLinea.SelectionChangeCommitted
