@@ -62,10 +62,12 @@ Partial Public Class FrmCatalogos
     End Sub
 
     ''' <summary>
-    ''' Only the area combo is prepared on load. The lists are filled when the selected tab changes.
+    ''' The area combo is prepared on load, and the first tab, Personal, is shown as a tab change
+    ''' shows it. The other lists are filled when the selected tab changes.
     ''' </summary>
     Private Sub FrmCatalogos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Selecciona_Combo(CmbAreas)
+        TabCatalogo_SelectedIndexChanged(sender, e)
     End Sub
     ''' <summary>
     ''' Tab index 0 is Personal, 1 Talleres and 2 Titulares. These indexes must follow the order the
@@ -101,7 +103,7 @@ Partial Public Class FrmCatalogos
     End Sub
     ''' <summary>
     ''' Checks run in screen order and stop at the first empty field, focusing it and returning
-    ''' False. Only empty text fails; a field of spaces passes.
+    ''' False. Only empty text, or a non-numeric employee key, fails; a field of spaces passes.
     ''' </summary>
     Private Function ValidaDatos(ByVal Catalogo As String) As Boolean
 
@@ -109,6 +111,11 @@ Partial Public Class FrmCatalogos
             Case "Personal"
                 If TxtIdEmpleado.Text = "" Then
                     MessageBox.Show("Escriba la Clave del Empleado", "Proceso Incompleto", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    TxtIdEmpleado.Focus()
+                    Return False
+                End If
+                If Not IsNumeric(TxtIdEmpleado.Text) Then
+                    MessageBox.Show("La Clave del Empleado debe ser numérica", "Campo Incompleto", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     TxtIdEmpleado.Focus()
                     Return False
                 End If
@@ -234,8 +241,8 @@ Partial Public Class FrmCatalogos
                 ' The audit text is built before the query so both reach GuardarCatalogo in one
                 ' call. The third argument is "" because an insert has no vehicle query.
                 Bitacora = Bitacora_Detalle(Login, Sesion, Date.Now, "Agregó Al Catálogo de Personal el ID " & TxtIdEmpleado.Text)
-                ' CLng needs digits in TxtIdEmpleado, but ValidaDatos checks only that it is not
-                ' empty. MaxLength 4 keeps the id at 9999 or below.
+                ' CLng needs digits in TxtIdEmpleado, which ValidaDatos checks is numeric.
+                ' MaxLength 4 keeps the id at 9999 or below.
                 QueryInsert = Inserta_CatalogoEmpleado(CLng(TxtIdEmpleado.Text), TxtRFC.Text, TxtNombre.Text, TxtApePat.Text, TxtApeMat.Text, TxtPuesto.Text, CStr(CmbAreas.SelectedValue), CBool(Titular))
                 If GuardarCatalogo(QueryInsert, Bitacora, "") Then
                     MessageBox.Show("Empleado Registrado Correctamente", "Proceso Completo", MessageBoxButtons.OK, MessageBoxIcon.Warning)
