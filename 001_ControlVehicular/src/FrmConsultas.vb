@@ -221,7 +221,7 @@ Public Class FrmConsultas
                     ' cleared before the loop.
                     ListaCedula.Items(nCont).SubItems.Add(ObjConsulta_BD("YearGenerado"))
                     ListaCedula.Items(nCont).SubItems.Add(ObtenerStatusCedula(ObjConsulta_BD("Status")))
-                    ListaCedula.Items(nCont).SubItems.Add(ObjConsulta_BD("Observaciones"))
+                    ListaCedula.Items(nCont).SubItems.Add(ObjConsulta_BD("Observaciones").ToString())
                     ' The month abbreviation follows the current culture. For example, 5 March
                     ' 2014 shows as 05/Mar/2014 in English.
                     ListaCedula.Items(nCont).SubItems.Add(Format(ObjConsulta_BD("Fecha_Mov"), "dd/MMM/yyyy"))
@@ -236,6 +236,8 @@ Public Class FrmConsultas
                 ConexionBD.Close()                              'CIERRO LA CONEXION SIEMPRE
             Catch errConexion As OleDb.OleDbException
                 MsgBox(errConexion.ToString)
+            Finally
+                ConexionBD.Close()
             End Try
 
         End With
@@ -316,6 +318,8 @@ Public Class FrmConsultas
 
         Catch errConexion As OleDb.OleDbException
             MsgBox(errConexion.ToString)
+        Finally
+            ConexionBD.Close()
         End Try
 
     End Function
