@@ -427,12 +427,16 @@ Public Class FrmControlUsuarios
         Dim wnContador As Short
 
         GrabarCuentasUsuarios(lsUsuario)
+        If lsUsuario = "" Then
+            Exit Sub
+        End If
         ReestablecerValoresPredeterminados()
         ActualizaGrdCuentasUsuarios()
         GrdCuentasUsuarios.Focus()
+        Dim lnFilas As Integer = GrdCuentasUsuarios.BindingContext(GrdCuentasUsuarios.DataSource, GrdCuentasUsuarios.DataMember).Count
         ' The grid was rebound and its position reset. This scans rows from 0 until the saved
         ' login is found and makes it current again.
-        While wnContador > -1
+        While wnContador > -1 AndAlso wnContador < lnFilas
             If GrdCuentasUsuarios.Item(wnContador, 0) = lsUsuario Then
                 GrdCuentasUsuarios.CurrentRowIndex = wnContador
                 wnContador = -1
@@ -465,6 +469,7 @@ Public Class FrmControlUsuarios
         End If
 
         If Graba_CuentasUsuarios(lsComando) = False Then
+            lsUsuario = ""
             Exit Sub
         Else
             MessageBox.Show("¡ La cuenta de usuario se guardo correctamente !", "Mensaje", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -546,13 +551,13 @@ Public Class FrmControlUsuarios
     End Sub
 
     Private Sub MarcarTodos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MarcarTodos.Click
-        If pnOperacion <> 0 Then
+        If pnOperacion <> 0 AndAlso TrvOpciones.SelectedNode IsNot Nothing Then
             HabilitarNodos(TrvOpciones.SelectedNode, True)
         End If
     End Sub
 
     Private Sub DesmarcarTodos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DesmarcarTodos.Click
-        If pnOperacion <> 0 Then
+        If pnOperacion <> 0 AndAlso TrvOpciones.SelectedNode IsNot Nothing Then
             HabilitarNodos(TrvOpciones.SelectedNode, False)
         End If
     End Sub
