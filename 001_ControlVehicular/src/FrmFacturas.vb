@@ -92,7 +92,7 @@ Public Class FrmFacturas
             Exit Sub
         End If
 
-        If Not ValidarId_Factura(CType(Me.TxtId_Factura.Text, Short)) Then
+        If Not ValidarId_Factura(CType(Me.TxtId_Factura.Text, Integer)) Then
             MessageBox.Show("¡ El Id de factura ya existe !", "Mensaje", _
                   MessageBoxButtons.OK, MessageBoxIcon.Warning)
             e.Cancel = True
@@ -100,7 +100,7 @@ Public Class FrmFacturas
 
     End Sub
 
-    Private Function ValidarId_Factura(ByVal lnId_Factura As Short)
+    Private Function ValidarId_Factura(ByVal lnId_Factura As Integer)
 
         Dim lcSwRes As Boolean
         Dim lcSelect As String
