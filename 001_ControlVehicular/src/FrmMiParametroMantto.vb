@@ -45,7 +45,7 @@ Partial Public Class FrmMiParametroMantto
         'Validaciones
         If chkFechaInicial.Checked Then
             'Si se eligio Fecha Inicial
-            If dtpFechaFinal.Value < dtpFechaInicial.Value Then
+            If dtpFechaFinal.Value.Date < dtpFechaInicial.Value.Date Then
                 MessageBox.Show("La Fecha Inicial no debe ser mayor a la Final", "¡Verifique!", _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
@@ -115,6 +115,7 @@ Partial Public Class FrmMiParametroMantto
             ' If the search was cancelled, txtNumEcon is left unchanged.
             If .pubSeleccionar = False Then
                 .Close()
+                .Dispose()
                 Exit Sub
             End If
 
@@ -122,6 +123,7 @@ Partial Public Class FrmMiParametroMantto
                 txtNumEcon.Text = .lvwVehiculos.SelectedItems(0).Text
             End If
             .Close()
+            .Dispose()
         End With
     End Sub
 
