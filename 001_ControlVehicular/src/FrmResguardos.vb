@@ -443,6 +443,7 @@ Public Class FrmResguardos
                 sNombre = .TxtMiParametroResguardo.Text
             End If
             .Close()
+            .Dispose()
         End With
         If sNombre = "" Then Exit Sub
         Call ImprimeReporte(3, sNombre, "")
@@ -454,22 +455,26 @@ Public Class FrmResguardos
             .Text = "Buscar Vehiculo"
             .ShowDialog()
             ' Closing the dialog without choosing leaves the form untouched.
-            If .pubSeleccionar = False Then .Close() : Exit Sub
+            If .pubSeleccionar = False Then .Close() : .Dispose() : Exit Sub
             If Not .lvwVehiculos.SelectedItems.Count = 0 Then
                 txtNumEcon.Text = .lvwVehiculos.SelectedItems(0).Text
                 txtNumEcon.Tag = .lvwVehiculos.SelectedItems(0).Text
 
                 ' The chosen number is loaded with the current Opcion, the same as typing it. A
                 ' non-empty message leaves the number in the box but does not stop the caller.
+                Call Cargar_DatosDep(Me)
                 strMsg = Cargar_DatosVehiculo(txtNumEcon.Text, Opcion, Me)
                 If Len(strMsg) > 0 Then
                     MessageBox.Show(strMsg, "Imposible Continuar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Else
                     txtNumEcon.Tag = txtNumEcon.Text
+                    tctlResguardo.Enabled = True
+                    BloqueTextos()
                 End If
                 txtNumEcon.Focus()
             End If
             .Close()
+            .Dispose()
         End With
     End Sub
 
