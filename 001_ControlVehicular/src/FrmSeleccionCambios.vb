@@ -90,7 +90,9 @@ Partial Public Class FrmSeleccionCambios
         Dim desc, sql As String
 
         If e.KeyCode = Keys.Delete Then
-            If ListViewCedula.Items.Count > 0 Then
+            If ListViewCedula.SelectedItems.Count > 0 Then
+                ' The selected filing is loaded as a click does, so the one deleted is the one selected.
+                ListViewCedula_Click(sender, e)
                 ' Button1 makes Yes the default answer.
                 If MessageBox.Show("¿Eliminar la Cédula Completa?", "!Confirme¡", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                     desc = "Eliminó la Cédula: " & TxtCedula.Text & " Con todo su contenido"
