@@ -133,6 +133,11 @@ Public Class FrmSeleccionarCedulaAlta
 
         Catch ex As InvalidCastException
             MsgBox(ex.ToString)
+        Catch ex As OleDbException
+            MsgBox(ex.ToString)
+        Finally
+            ' Closing the connection closes a reader left open by an error.
+            Conexion.Close()
         End Try
     End Sub
     'Rutina que pasa los vehiculos de la Tabla Temporal al Sistema dentro de una transaccion
