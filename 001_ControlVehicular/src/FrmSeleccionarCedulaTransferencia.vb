@@ -83,8 +83,8 @@ Partial Public Class FrmSeleccionarCedulaTransferencia
         Instruccion.Parameters.AddWithValue("@Id_Cedula", Cedula)
         FormTitularTrans.Text = "Titulares de la Cédula de Transferencia: " & Cedula
         FormTitularTrans.Cedula = Cedula
+        Dim Lector As System.Data.OleDb.OleDbDataReader = Nothing
         Try
-            Dim Lector As System.Data.OleDb.OleDbDataReader
             Conexion.Open()
             Lector = Instruccion.ExecuteReader
             ' Only the first matching row is used. With no row, the text boxes stay empty and the
@@ -108,10 +108,17 @@ Partial Public Class FrmSeleccionarCedulaTransferencia
         Catch ex As System.Data.OleDb.OleDbException
             ' Only OleDbException is caught here.
             MsgBox(ex.ToString)
+        Finally
+            If Lector IsNot Nothing Then Lector.Close()
+            Conexion.Close()
         End Try
     End Sub
 
     Private Sub btnEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnviar.Click
+        If Me.ListViewCedula.SelectedItems.Count = 0 Then
+            MessageBox.Show("Debe seleccionar una Cédula de Transferencia", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         ' The chosen option decides the code passed to ImprimeCedula.
         If rbtCedula.Checked Then
             ImprimeCedula(2, Me.ListViewCedula.SelectedItems(0).SubItems(0).Text)
