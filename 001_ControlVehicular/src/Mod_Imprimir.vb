@@ -36,6 +36,7 @@ Module Mod_Imprimir
     Public Sub ImprimeCedula(ByVal elReporte As Byte, ByVal NoCed As String)
         Dim frmVisor As New FrmReportes
         Dim sPapel As String
+        LiberaReporteAnterior()
         miReporte = New ReportDocument
         ' The enum name becomes the file name, e.g. 21 loads "CedulaTransferenciaGeneral.rpt" from
         ' sRuta.
@@ -56,11 +57,19 @@ Module Mod_Imprimir
         End Select
         frmVisor.CrwVistaPreliminar.ReportSource = miReporte
         frmVisor.ShowDialog()
+        frmVisor.Dispose()
+    End Sub
+    Private Sub LiberaReporteAnterior()
+        If miReporte IsNot Nothing Then
+            miReporte.Close()
+            miReporte.Dispose()
+        End If
     End Sub
     Public Sub ImprimeReporte(ByVal elReporte As Byte, ByVal Filtro As String, ByVal parametroA As String)
         Dim frmVisor As New FrmReportes
         Dim myLogOnInfo As New TableLogOnInfo
         Dim sPapel As String
+        LiberaReporteAnterior()
         miReporte = New ReportDocument
         sPapel = [Enum].GetName(GetType(ControlVehicular.Mod_Imprimir.Reporte), elReporte)
         miReporte.Load(sRuta & sPapel & ".rpt")
@@ -86,10 +95,12 @@ Module Mod_Imprimir
         End Select
         frmVisor.CrwVistaPreliminar.ReportSource = miReporte
         frmVisor.ShowDialog()
+        frmVisor.Dispose()
     End Sub
     Public Sub ImprimeMantto(ByVal elReporte As Byte, ByVal Seleccion As String, ByVal Responsable As String)
         Dim frmVisor As New FrmReportes
         Dim sPapel As String
+        LiberaReporteAnterior()
         miReporte = New ReportDocument
         sPapel = [Enum].GetName(GetType(ControlVehicular.Mod_Imprimir.Reporte), elReporte)
         miReporte.Load(sRuta & sPapel & ".rpt")
@@ -105,6 +116,7 @@ Module Mod_Imprimir
         miReporte.RecordSelectionFormula = Seleccion
         frmVisor.CrwVistaPreliminar.ReportSource = miReporte
         frmVisor.ShowDialog()
+        frmVisor.Dispose()
     End Sub
     Public Sub ConectaTablas(ByVal reporte As ReportDocument, ByVal Servidor As String, ByVal BaseDatos As String, ByVal Password As String)
         Dim myLogOnInfo As New TableLogOnInfo

@@ -65,6 +65,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
     End Class
 
     Public Class ReportDocument
+        Inherits System.ComponentModel.Component
         Public ReadOnly Property FileName As String
         Public ReadOnly Property Parameters As New SortedDictionary(Of Integer, Object)
         Public Property RecordSelectionFormula As String = ""
@@ -76,6 +77,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
         Public Sub Load(ByVal filename As String)
             _FileName = filename
+        End Sub
+
+        ' The document no longer holds the report it loaded.
+        Public Sub Close()
+            _FileName = Nothing
         End Sub
 
         Public Sub SetDatabaseLogon(ByVal user As String, ByVal password As String)
