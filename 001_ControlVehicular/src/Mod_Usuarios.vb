@@ -39,6 +39,8 @@ Module Mod_Usuarios
             End If
         Catch er As OleDbException
             MsgBox(er.ToString)
+        Finally
+            If Cmd.Connection IsNot Nothing Then Cmd.Connection.Close()
         End Try
     End Function
 
@@ -87,7 +89,7 @@ Module Mod_Usuarios
         Dim Cn As New OleDbConnection(Conectar)
         Dim Cmd As New OleDbCommand("Select * From vUsuarios Where Usuario=?", Cn)
         Cmd.Parameters.Add(New OleDbParameter("@Usuario", Usuario & ""))
-        Dim Resultados As OleDbDataReader
+        Dim Resultados As OleDbDataReader = Nothing
         Try
             Cn.Open()
             Resultados = Cmd.ExecuteReader()
@@ -99,12 +101,16 @@ Module Mod_Usuarios
                 Forma.PanelUsuario.Text = Resultados.Item("NombreUsuario")
                 Forma.PanelArea.Text = Resultados.Item("Descripcion_Area")
                 Forma.Tag = Resultados.Item("Permisos") & ""
+                Resultado = True
             End If
             Resultados.Close()
             Cn.Close()
             VisualizaDatosUsuario = Resultado
         Catch Er As OleDbException
             MsgBox(Er.ToString)
+        Finally
+            If Resultados IsNot Nothing Then Resultados.Close()
+            Cn.Close()
         End Try
     End Function
 
