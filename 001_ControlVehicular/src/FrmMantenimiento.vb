@@ -394,6 +394,7 @@ Public Class FrmMantenimiento
                 .Close()
                 oFrmBusVehiculo = Nothing
             End If
+            .Dispose()
         End With
     End Sub
     Private Sub txtNumFactura_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNumFactura.KeyPress

@@ -59,7 +59,7 @@ Module Mod_Imprimir
         frmVisor.ShowDialog()
         frmVisor.Dispose()
     End Sub
-    Private Sub LiberaReporteAnterior()
+    Public Sub LiberaReporteAnterior()
         If miReporte IsNot Nothing Then
             miReporte.Close()
             miReporte.Dispose()

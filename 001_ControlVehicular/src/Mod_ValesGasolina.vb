@@ -23,6 +23,7 @@ Partial Module Mod_ValesGasolina
         Dim frmVisor As New FrmReportes
         Dim Seleccion As String = ""
         Dim lsPeriodo As String = ""
+        LiberaReporteAnterior()
         miReporte = New ReportDocument
         miReporte.Load(sRuta & Reportes(Tipo) & ".rpt")
         miReporte.SetDatabaseLogon("Admin", sPassword)
@@ -54,6 +55,7 @@ Partial Module Mod_ValesGasolina
         miReporte.RecordSelectionFormula = Seleccion
         frmVisor.CrwVistaPreliminar.ReportSource = miReporte
         frmVisor.ShowDialog()
+        frmVisor.Dispose()
     End Sub
 
     ' Rango de fechas de entrega, ambas incluidas
