@@ -64,6 +64,8 @@ Module Mod_Usuarios
             End If
         Catch er As OleDbException
             MsgBox(er.ToString)
+        Finally
+            If Cmd.Connection IsNot Nothing Then Cmd.Connection.Close()
         End Try
     End Function
 
