@@ -22,7 +22,7 @@ Public Class PruebasAltas
     End Function
 
     ' Captura un vehiculo con los datos obligatorios, eligiendo marca, linea y empleado como el usuario
-    Private Sub Captura(ByVal F As FrmAltas, ByVal Serie As String, Optional ByVal Empleado As Boolean = True)
+    Private Sub Captura(ByVal F As FrmAltas, ByVal Serie As String, Optional ByVal Empleado As Boolean = True, Optional ByVal OtraMarca As Integer = 0)
         F.TxtSerie.Text = Serie
         F.TxtMotor.Text = "M-" & Serie
         F.TxtColor.Text = "BLANCO"
@@ -34,6 +34,10 @@ Public Class PruebasAltas
         Clic(F, "CmbMarca_SelectionChangeCommitted")
         F.CmbLinea.SelectedValue = 1
         Clic(F, "CmbLinea_SelectionChangeCommitted")
+        If OtraMarca > 0 Then
+            F.CmbMarca.SelectedValue = OtraMarca
+            Clic(F, "CmbMarca_SelectionChangeCommitted")
+        End If
         F.CmbEmpleado.SelectedValue = 1
         If Empleado Then Clic(F, "CmbEmpleado_SelectionChangeCommitted")
         Clic(F, "MnuGuardar_Click")
@@ -66,6 +70,9 @@ Public Class PruebasAltas
 
     <Test>
     Public Sub GuardarDaElSiguienteEconomicoConResguardoYBitacoraYLimpiaLaForma()
+        Ejecuta("Insert Into Cat_VehMarca Values (2, 'FORD')")
+        Ejecuta("Insert Into Cat_VehLinea Values (2, 'RANGER', 2)")
+        Ejecuta("Insert Into Cat_VehTipo Values (2, 'PICKUP', 2)")
         Dim F As FrmAltas = Altas()
         Captura(F, "SERIE1")
         Assert.AreEqual("", F.TxtSerie.Text)
@@ -73,13 +80,14 @@ Public Class PruebasAltas
         F.RbFrenosM.Checked = True
         F.RbSuspAmortM.Checked = True
         F.RbSistElectR.Checked = True
-        Captura(F, "SERIE2")
+        ' Otra marca despues de la linea: la linea y el tipo son los de esa marca
+        Captura(F, "SERIE2", OtraMarca:=2)
         F.Close()
 
         Assert.AreEqual({"Alta del Vehículo con No. Economico : 00012081001", "Alta del Vehículo con No. Economico : 00012081002"}, Mensajes.ToArray())
         Assert.AreEqual(3, Valor("Select UltimoNumero From Tbl_NoEconomicos Where Clave='0001220081'"))
         Assert.AreEqual("SERIE1|1|1|1|B|R|000120000000000", Valor("Select Serie || '|' || Cve_Marca || '|' || Cve_Linea || '|' || Cve_Tipo || '|' || EstadoFisico || '|' || TipMov || '|' || Cve_Area From Tbl_Vehiculos Where No_Economico='00012081001'"))
-        Assert.AreEqual("M", Valor("Select EstadoFisico From Tbl_Vehiculos Where No_Economico='00012081002'"))
+        Assert.AreEqual("M|2|2|2", Valor("Select EstadoFisico || '|' || Cve_Marca || '|' || Cve_Linea || '|' || Cve_Tipo From Tbl_Vehiculos Where No_Economico='00012081002'"))
         Assert.AreEqual("1|00012|P|M", Valor("Select Id_Empleado || '|' || CveDep || '|' || Status || '|' || Edo_Motor From Tbl_Resguardo Where No_Economico='00012081002'"))
         Assert.AreEqual(2, Valor("Select Count(*) From Tbl_DetalleBitacora Where DescripcionMov Like 'Alta Economico: 0001208100%'"))
     End Sub

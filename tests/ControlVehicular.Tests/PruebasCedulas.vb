@@ -150,6 +150,10 @@ Public Class PruebasCedulas
         Dim T As New FrmSeleccionarCedulaTransferencia
         Elige(T, T.ListViewCedula)
         Clic(T, "BtnImprimir_Click")
+        T.ListViewCedula.Items(0).Selected = False
+        Clic(T, "btnEnviar_Click")
+        Assert.AreEqual({"Debe seleccionar una Cédula de Transferencia"}, Mensajes.ToArray())
+        T.ListViewCedula.Items(0).Selected = True
         Clic(T, "btnEnviar_Click")
         StringAssert.EndsWith("CedulaTransferencia.rpt", miReporte.FileName)
         Assert.AreEqual("{vCedulaTransferencia.Id_Cedula}='" & Dep & "200801'", miReporte.RecordSelectionFormula)

@@ -131,15 +131,19 @@ Public Class PruebasMantenimiento
                                                P.chkNoEcon.Checked = True
                                                P.txtNumEcon.Text = "21000050001"
                                                P.chkFechaInicial.Checked = True
-                                               P.dtpFechaInicial.Value = New Date(2008, 1, 31)
-                                               Clic(P, "BtnAceptar_Click")
+                                               ' El mismo dia en las dos fechas, cada una con su hora
+                                               P.dtpFechaInicial.Value = New Date(2008, 1, 31, 10, 0, 0)
+                                               P.chkFechaFinal.Checked = True
+                                               P.dtpFechaFinal.Value = New Date(2008, 1, 31, 9, 0, 0)
+                                               ' Despues del tick del reloj, que asi cierra un aviso
+                                               P.BeginInvoke(Sub() Clic(P, "BtnAceptar_Click"))
                                            End Sub
         Dim Texto As String = Visor(Sub() Clic(New FrmMantenimiento, "mnuRptVehiculos_Click"))
 
         Assert.AreEqual("PEDRO RAMIREZ", Responsable)
         StringAssert.Contains(sRuta & "Mantenimiento.rpt", Texto)
         StringAssert.Contains("Parámetro 3: RESPONSABLE DEL AREA DE MANTTO.: PEDRO RAMIREZ", Texto)
-        StringAssert.Contains("{Tbl_Mantenimiento.No_Economico}='21000050001' And {Tbl_Mantenimiento.Fecha_Servicio}>=#01/31/2008#", Texto)
+        StringAssert.Contains("{Tbl_Mantenimiento.No_Economico}='21000050001' And {Tbl_Mantenimiento.Fecha_Servicio}>=#01/31/2008# And {Tbl_Mantenimiento.Fecha_Servicio}<=#01/31/2008#", Texto)
     End Sub
 
     <Test>

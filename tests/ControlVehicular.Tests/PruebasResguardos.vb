@@ -45,7 +45,14 @@ Public Class PruebasResguardos
 
     <Test>
     Public Sub AsignarDaElVehiculoAlEmpleadoConSuArea()
-        Carga("mnuAsingar_Click", Libre)
+        ' El vehiculo elegido con el buscador se carga como con Enter en su numero
+        Clic(F, "mnuAsingar_Click")
+        Dialogos("FrmBuscarVehiculo") = Sub(B As Form)
+                                            Dim Buscar As FrmBuscarVehiculo = B
+                                            Buscar.lvwVehiculos.FindItemWithText(Libre).Selected = True
+                                            Clic(Buscar, "BtnSeleccionar_Click")
+                                        End Sub
+        Clic(F, "BtnBuscarAuto_Click")
         Assert.IsTrue(F.tctlResguardo.Enabled)
         Assert.AreEqual({"NISSAN", "TSURU", "SEDAN", "AUTOMOVIL", "2020", "BUENO"}, {F.lblMarca.Text, F.lblLinea.Text, F.lblTipo.Text, F.lblClase.Text, F.lblModelo.Text, F.lblEdoFis.Text})
         Assert.AreEqual("LIC. MARIA GARCIA MORALES", F.txtTitularDep.Text)

@@ -59,7 +59,12 @@ Public Class PruebasUsuarios
     Public Sub ElCambioDeAreaDeUnEmpleadoMueveSusVehiculosYSuBajaLoQuitaDeLaLista()
         Dim F As New FrmCatalogos
         F.Show()
+        Assert.AreEqual({"1", "Catálogo: Personal", "False"}, {F.ListaPersonal.Items(0).Text, F.LblCatalogo.Text, F.ListaTitular.Visible.ToString()})
         Clic(F, "BtnAgregar_Click")
+        F.TxtIdEmpleado.Text = "7A"
+        Clic(F, "BtnGrabar_Click")
+        Assert.AreEqual({"La Clave del Empleado debe ser numérica"}, Mensajes.ToArray())
+        Mensajes.Clear()
         F.TxtIdEmpleado.Text = "77"
         F.TxtNombre.Text = "ANA"
         F.TxtApePat.Text = "LOPEZ"

@@ -55,15 +55,16 @@ Public Class PruebasVales
         Agrega("ECO-1")
         Dialogos("FrmFacturas") = Sub(F As Form)
                                       Dim Factura As FrmFacturas = F
-                                      Factura.TxtId_Factura.Text = "9"
+                                      Factura.TxtId_Factura.Text = "40000"
+                                      Invoca(Factura, "TxtId_Factura_Validating", Factura.TxtId_Factura, New ComponentModel.CancelEventArgs)
                                       Factura.TxtNoFactura.Text = "F-200"
                                       Factura.TxtCompañia.Text = "PEMEX"
                                       Factura.TxtMontoTotal.Text = "2,500.00"
                                       Clic(Factura, "BtnGuardar_Click")
                                   End Sub
         Clic(Forma, "BtnAgregarFactura_Click")
-        Assert.AreEqual(2500, Valor("Select MontoDisponible From Tbl_FacturaValesGasolina Where Id_Factura=9 And MontoTotal=2500"))
-        Assert.AreEqual(9, Forma.CmbNoFactura.SelectedValue)
+        Assert.AreEqual(2500, Valor("Select MontoDisponible From Tbl_FacturaValesGasolina Where Id_Factura=40000 And MontoTotal=2500"))
+        Assert.AreEqual(40000, Forma.CmbNoFactura.SelectedValue)
         Assert.AreEqual("2,500.00", Forma.TxtMontoDisponible.Text)
     End Sub
 

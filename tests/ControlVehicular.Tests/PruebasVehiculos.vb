@@ -64,6 +64,10 @@ Public Class PruebasVehiculos
         Assert.AreEqual(1, Valor("Select Count(*) From Tbl_VehiculosHistorial Where No_Economico='" & Economico & "'"))
         Assert.AreEqual(1, Forma.ListViewVehiculo.Items.Count)
 
+        ' Suprimir en una cedula elegida con las flechas, sin clic
+        Forma = New FrmSeleccionCambios
+        Forma.Show()
+        Forma.ListViewCedula.Items(0).Selected = True
         Invoca(Forma, "ListViewCedula_KeyDown", Forma.ListViewCedula, New KeyEventArgs(Keys.Delete))
         Assert.AreEqual("B", Valor("Select Status From Tbl_CedulaAlta Where Id_Cedula='" & Cedula & "'"))
         Assert.AreEqual(2, Valor("Select Count(*) From Tbl_Vehiculos Where TipMov='X'"))
