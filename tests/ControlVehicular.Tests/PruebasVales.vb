@@ -160,7 +160,7 @@ Public Class PruebasVales
         Assert.AreEqual(2, CType(Forma.GrdRecibos.DataSource, DataSet).Tables(0).Rows.Count)
         ' El icono del dialogo se lee de ..\Iconos, junto a la carpeta del programa
         Dim Carpeta As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "..", "001_ControlVehicular", "src", "bin")
+        Environment.CurrentDirectory = IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "..", "ControlVehicular", "bin")
         Try
             Abre("Buscar_Click", "FrmMiParametro", "TxtMiParametro", "ECO-2")
         Finally
