@@ -4,7 +4,7 @@ Partial Public Class FrmCatalogos
     ''' True means Grabar inserts a new record; False means it updates the record loaded by
     ''' Modificar. Agregar sets it True and the LlenarDatos routines set it False.
     ''' </summary>
-    Private Bandera As Boolean = True
+    Private Agregando As Boolean = True
     ''' <summary>
     ''' Area value of the employee as loaded for editing. It is read back from the combo, so it
     ''' compares in the same form as the value chosen at save time.
@@ -77,7 +77,7 @@ Partial Public Class FrmCatalogos
         Select Case TabCatalogo.SelectedIndex
             Case 0
                 If ValidaDatos("Personal") Then
-                    If Bandera Then
+                    If Agregando Then
                         Guardar("Personal")
                     Else
                         Actualizar("Personal")
@@ -85,17 +85,17 @@ Partial Public Class FrmCatalogos
                 End If
             Case 1
                 If ValidaDatos("Taller") Then
-                    If Bandera Then
+                    If Agregando Then
                         Guardar("Taller")
                     Else
                         Actualizar("Taller")
                     End If
                 End If
             ' Titulares accepts only updates, matching Agregar refusing new records here. While
-            ' Bandera is still True, Grabar does nothing on this tab.
+            ' Agregando is still True, Grabar does nothing on this tab.
             Case 2
                 If ValidaDatos("Titular") Then
-                    If Bandera = False Then
+                    If Agregando = False Then
                         Actualizar("Titular")
                     End If
                 End If
@@ -385,12 +385,12 @@ Partial Public Class FrmCatalogos
                 TxtIdEmpleado.Focus()
                 BtnGrabar.Enabled = True
                 BtnCancelar.Enabled = True
-                Bandera = True
+                Agregando = True
             Case 1
                 TxtCveTaller.Focus()
                 BtnGrabar.Enabled = True
                 BtnCancelar.Enabled = True
-                Bandera = True
+                Agregando = True
             ' The Titulares catalogue has a fixed set of records and can only be edited.
             Case 2
                 MsgBox("No es posible agregar más registros en este Catálogo", MsgBoxStyle.Exclamation, "Aviso del Sistema")
@@ -564,7 +564,7 @@ Partial Public Class FrmCatalogos
                 ChkTitular.Checked = False
             End If
             BtnGrabar.Enabled = True
-            Bandera = False
+            Agregando = False
             BtnCancelar.Enabled = True
             ' The key is locked while editing so the update targets the loaded record.
             TxtIdEmpleado.Enabled = False
@@ -585,7 +585,7 @@ Partial Public Class FrmCatalogos
             TxtTitularTaller.Text = ListaTaller.SelectedItems(0).SubItems(4).Text
             TxtRfcTaller.Text = ListaTaller.SelectedItems(0).SubItems(5).Text
             BtnGrabar.Enabled = True
-            Bandera = False
+            Agregando = False
             BtnCancelar.Enabled = True
             TxtCveTaller.Enabled = False
             TxtTelefono.Focus()
@@ -609,7 +609,7 @@ Partial Public Class FrmCatalogos
             TxtApmUaa.Text = ListaTitular.SelectedItems(0).SubItems(7).Text
             TxtNombreUaa.Text = ListaTitular.SelectedItems(0).SubItems(8).Text
             BtnGrabar.Enabled = True
-            Bandera = False
+            Agregando = False
             BtnCancelar.Enabled = True
             TxtIdTitular.Enabled = False
             TxtProfesionTitular.Focus()
