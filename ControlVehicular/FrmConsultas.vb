@@ -233,11 +233,10 @@ Public Class FrmConsultas
 
                 ObjConsulta_BD.Close()      'CIERRO EL OBJETO
 
-                ConexionBD.Close()                              'CIERRO LA CONEXION SIEMPRE
             Catch errConexion As OleDb.OleDbException
                 MsgBox(errConexion.ToString)
             Finally
-                ConexionBD.Close()
+                ConexionBD.Close()                              'CIERRO LA CONEXION SIEMPRE
             End Try
 
         End With
@@ -314,12 +313,10 @@ Public Class FrmConsultas
 
             End If
 
-            ConexionBD.Close()                              'CIERRO LA CONEXION SIEMPRE
-
         Catch errConexion As OleDb.OleDbException
             MsgBox(errConexion.ToString)
         Finally
-            ConexionBD.Close()
+            ConexionBD.Close()                              'CIERRO LA CONEXION SIEMPRE
         End Try
 
     End Function

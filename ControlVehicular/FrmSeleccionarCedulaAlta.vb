@@ -96,10 +96,8 @@ Public Class FrmSeleccionarCedulaAlta
             ' An empty list means the holding table has no rows, so nothing is written.
             If TodosVehiculos = "" Then
                 MessageBox.Show("No existen registros para agregar")
-                Conexion.Close()
             ElseIf ListViewCedula.SelectedItems.Count = 0 Then
                 MessageBox.Show("Seleccione una Cédula", "Proceso Incompleto", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Conexion.Close()
             Else
                 IdCedula = ListViewCedula.SelectedItems(0).SubItems(0).Text
                 ' Obtiene el área de la dependencia
@@ -136,7 +134,7 @@ Public Class FrmSeleccionarCedulaAlta
         Catch ex As OleDbException
             MsgBox(ex.ToString)
         Finally
-            ' Closing the connection closes a reader left open by an error.
+            ' Closes the connection, and with it a reader left open by an error.
             Conexion.Close()
         End Try
     End Sub

@@ -31,7 +31,6 @@ Module Mod_Usuarios
             Cmd.Connection = New OleDbConnection(Conectar)
             Cmd.Connection.Open()
             StrHash2 = Cmd.ExecuteScalar()
-            Cmd.Connection.Close()
             If StrHash2 = StrHash Then
                 CompareHash = True
             Else
@@ -56,7 +55,6 @@ Module Mod_Usuarios
             Cmd.Connection = New OleDbConnection(Conectar)
             Cmd.Connection.Open()
             Usr = Cmd.ExecuteScalar()
-            Cmd.Connection.Close()
             If Usuario = Usr Then
                 UsuarioValido = True
             Else
@@ -105,8 +103,6 @@ Module Mod_Usuarios
                 Forma.Tag = Resultados.Item("Permisos") & ""
                 Resultado = True
             End If
-            Resultados.Close()
-            Cn.Close()
             VisualizaDatosUsuario = Resultado
         Catch Er As OleDbException
             MsgBox(Er.ToString)
