@@ -448,9 +448,9 @@ Partial Public Class FrmAltas
 
     Private Sub CmbMarca_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbMarca.SelectionChangeCommitted
         ' Choosing a marca reloads the líneas for it, and then the types for the línea now
-        ' selected.
+        ' selected, as choosing that línea does.
         Mod_LecturasBD.LlenarCombo(Me.CmbLinea, "Select Cve_Linea,Descripcion_Lin From Cat_VehLinea Where Marca=" & CmbMarca.SelectedValue & " Order By Descripcion_Lin", "Cat_VehLinea")
-        Mod_LecturasBD.LlenarCombo(CmbTipo, "Select Cve_Tipo,Descripcion_Tipo From Cat_VehTipo Where Linea=" & CmbLinea.SelectedValue & " Order By Descripcion_Tipo", "Cat_VehTipo")
+        CmbLinea_SelectionChangeCommitted(sender, e)
     End Sub
 
     Private Sub CmbLinea_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbLinea.SelectionChangeCommitted
