@@ -344,7 +344,7 @@ Partial Public Class FrmValesGasolina
 
     Private Function ObtieneDisponible(ByVal lnId_Factura As Integer)
         Dim Comando As OleDbCommand
-        Dim lnMontoDisponible As Long
+        Dim lnMontoDisponible As Double
         Dim Lector As OleDbDataReader
 
         Conexion.Open()

@@ -13,7 +13,7 @@ Partial Public Class FrmValesGasolina
         If TxtFolio_Inicial.Text = "" Or TxtFolio_Final.Text = "" Or TxtValor_Vale.Text = 0 Then Exit Sub
         ' For example, 10 vouchers of 50.00 cost 500.00. The cost is checked against the invoice's
         ' remaining amount before the row is accepted.
-        lnCosto = Val(TxtValor_Vale.Text) * Val(TxtNo_Vales.Text)
+        lnCosto = CDbl(TxtValor_Vale.Text) * Val(TxtNo_Vales.Text)
         If lnCosto > TxtMontoDisponible.Text Then
             MessageBox.Show("El monto Total de todos los Vales es mayor que lo disponible en la Factura", "Mensaje", 0, MessageBoxIcon.Exclamation)
             TxtValor_Vale.Focus()
@@ -33,10 +33,8 @@ Partial Public Class FrmValesGasolina
             ' position.
             LvwVales.Items(pnContador).SubItems.Add(pnId_Factura)
             pnContador += 1
-            ' Convert.ToUInt32 rounds the sum to a whole number, so the two decimals always show
-            ' zeros. A negative result would throw OverflowException.
-            TxtTotalenVales.Text = Format(Convert.ToUInt32(TxtTotalenVales.Text + lnCosto), "#,##0.#0")
-            TxtMontoDisponible.Text = Format(Convert.ToUInt32(TxtMontoDisponible.Text - lnCosto), "#,##0.#0")
+            TxtTotalenVales.Text = Format(TxtTotalenVales.Text + lnCosto, "#,##0.#0")
+            TxtMontoDisponible.Text = Format(TxtMontoDisponible.Text - lnCosto, "#,##0.#0")
             ' This keeps the per-invoice cache in step with the text box, so the remaining amount
             ' is kept when another invoice is chosen.
             ActualizaaFacturas(pnId_Factura, aFacturas, TxtMontoDisponible.Text)
@@ -102,8 +100,8 @@ Partial Public Class FrmValesGasolina
             Next i
             LvwVales.Items(lnLimiteSuperiorF).Remove()
             pnContador -= 1
-            TxtTotalenVales.Text = Format(Convert.ToUInt32(TxtTotalenVales.Text - lnM), "#,##0.#0")
-            TxtMontoDisponible.Text = Format(Convert.ToUInt32(TxtMontoDisponible.Text + lnM), "#,##0.#0")
+            TxtTotalenVales.Text = Format(TxtTotalenVales.Text - lnM, "#,##0.#0")
+            TxtMontoDisponible.Text = Format(TxtMontoDisponible.Text + lnM, "#,##0.#0")
             ActualizaaFacturas(pnId_Factura, aFacturas, TxtMontoDisponible.Text)
         End If
     End Sub
@@ -137,12 +135,15 @@ Partial Public Class FrmValesGasolina
         Dim lnFolioRecibo As Integer, lnSubfolio As Short, i As Short
         If Not ValidarControles() Then Exit Sub
         If pnOperacion = 1 Then AltasVales(lnFolioRecibo, lnSubfolio) Else ModificarVales(lnFolioRecibo, lnSubfolio)
+        ' Receipt 0 means nothing was saved, so the vouchers stay on the form to be saved again.
+        If lnFolioRecibo = 0 Then Exit Sub
         ReestablecerValoresPredeterminados()
         ActualizaGrdRecibos(TxtNo_Economico.Text)
         GrdRecibos.Focus()
         ' i starts at 0. The loop scans grid rows until folio (column 0) and subfolio (column 12)
-        ' match the saved receipt, then selects that row.
-        While i > -1
+        ' match the saved receipt, then selects that row; a receipt that failed to save is not
+        ' there, and the scan stops at the last row.
+        While i > -1 And i < Me.BindingContext(GrdRecibos.DataSource, GrdRecibos.DataMember).Count
             If GrdRecibos.Item(i, 0) = lnFolioRecibo And GrdRecibos.Item(i, 12) = lnSubfolio Then
                 GrdRecibos.CurrentRowIndex = i
                 i = -1
@@ -205,7 +206,11 @@ Partial Public Class FrmValesGasolina
                             Replace(lsMensajeBitacora, "'", "''") & "')"
 
             ' On failure the remaining rows are skipped, and no success message or print follows.
-            If Not Graba_ValesGasolina(lsSqlvales, lsSqlUpdate, lsSqlDetalle) Then Exit Sub
+            ' When the first row fails nothing is saved, and receipt 0 tells Grabar_Click so.
+            If Not Graba_ValesGasolina(lsSqlvales, lsSqlUpdate, lsSqlDetalle) Then
+                If lnCantidad = 0 Then lnFolioRecibo = 0
+                Exit Sub
+            End If
         Next lnCantidad
 
         MessageBox.Show("¡ Los vales se guardaron correctamente !", "Mensaje", 0, MessageBoxIcon.Information)

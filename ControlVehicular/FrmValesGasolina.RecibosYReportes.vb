@@ -161,14 +161,12 @@ Partial Public Class FrmValesGasolina
         ' The original invoice and amount are kept so the old amount can be given back when
         ' saving.
         pnId_FacturaOriginal = CmbNoFactura.SelectedValue
-        ' The field is Int16, so the product is stored as a whole number. For example, 100.5
-        ' becomes 100 under banker's rounding.
-        pnTotalOriginal = Val(TxtValor_Vale.Text) * Val(TxtNo_Vales.Text)
+        pnTotalOriginal = CDbl(TxtValor_Vale.Text) * Val(TxtNo_Vales.Text)
 
         ' The voucher being edited is shown as if it did not exist yet. For example, a balance of
         ' 1,000 with a 500 voucher shows 1,500, and the vehicle total drops by 500.
-        TxtMontoDisponible.Text = Format(Convert.ToUInt32(CDbl(TxtMontoDisponible.Text) + pnTotalOriginal), "#,##0.#0")
-        TxtTotalenVales.Text = Format(Convert.ToUInt32(CDbl(TxtTotalenVales.Text) - pnTotalOriginal), "#,##0.#0")
+        TxtMontoDisponible.Text = Format(CDbl(TxtMontoDisponible.Text) + pnTotalOriginal, "#,##0.#0")
+        TxtTotalenVales.Text = Format(CDbl(TxtTotalenVales.Text) - pnTotalOriginal, "#,##0.#0")
 
         pnId_Factura = CmbNoFactura.SelectedValue
         ActualizaaFacturas(pnId_FacturaOriginal, aFacturas, TxtMontoDisponible.Text)

@@ -81,10 +81,9 @@ Partial Public Class FrmValesGasolina
     Private pnId_Factura As Integer
     Private pnId_FacturaOriginal as Integer
     ''' <summary>
-    ''' Short holds only -32768 to 32767. Assigning a larger total raises OverflowException instead
-    ''' of wrapping.
+    ''' Double keeps the cents, so the invoice gets back the amount it was charged.
     ''' </summary>
-    Private pnTotalOriginal As Short
+    Private pnTotalOriginal As Double
     Private pnContador As Short
     Private pbLlenandoDataSet As Boolean
     ''' <summary>

@@ -81,6 +81,16 @@ Public Class PruebasVales
         Assert.AreEqual(300, Disponible())
         Assert.AreEqual(2, Valor("Select Count(*) From Tbl_DetalleBitacora Where DescripcionMov Like 'Alta a Vale de Gasolina: No. Económico: ECO-1  Folio: 1%'"))
         Assert.AreEqual("1", Forma.TxtFolioRecibo.Text)
+
+        ' El recibo 2 ya lo tiene otro vehiculo: no se guarda nada y los vales siguen en la forma
+        Recibo(2, 5, "ECO-2", 900, 901)
+        Mensajes.Clear()
+        Agrega("ECO-1")
+        Captura("301", "302", "10.00")
+        Graba()
+        StringAssert.StartsWith("No se pudo guardar la información", Mensajes(0))
+        Assert.AreEqual(1, Forma.LvwVales.Items.Count)
+        Assert.AreEqual(300, Disponible())
     End Sub
 
     <Test>
@@ -92,16 +102,17 @@ Public Class PruebasVales
         Assert.IsTrue(Cancela.Cancel)
         StringAssert.StartsWith("¡ El vehículo no se encuentra resguardado !", Mensajes(0))
 
-        ' El saldo alcanza justo para 20 vales de 50; despues ni un vale de 1
+        ' El saldo no alcanza para 2 vales de 1,000; alcanza justo para 20 vales de 50; despues ni un vale de 1
         Clic(Forma, "Cancelar_Click")
         Agrega("ECO-1")
+        Captura("1", "2", "1,000.00")
         Captura("1", "21", "50.00")
         Captura("1", "20", "50.00")
         Captura("21", "21", "1.00")
         Assert.AreEqual(1, Forma.LvwVales.Items.Count)
         Assert.AreEqual("0.00", Forma.TxtMontoDisponible.Text)
         Assert.AreEqual("El monto Total de todos los Vales es mayor que lo disponible en la Factura", Mensajes(1))
-        Assert.AreEqual(3, Mensajes.Count)
+        Assert.AreEqual(4, Mensajes.Count)
     End Sub
 
     <Test>
@@ -124,13 +135,14 @@ Public Class PruebasVales
     <Test>
     Public Sub ModificarYEliminarDevuelvenElMontoALaFactura()
         Agrega("ECO-1")
-        Captura("101", "110", "50.00")
+        Captura("101", "110", "50.25")
+        Assert.AreEqual("497.50", Forma.TxtMontoDisponible.Text)
         Graba()
         Clic(Forma, "Modificar_Click")
         Assert.AreEqual("1,000.00", Forma.TxtMontoDisponible.Text)
-        Captura("101", "104", "50.00")
+        Captura("101", "104", "50.25")
         Graba()
-        Assert.AreEqual(800, Disponible())
+        Assert.AreEqual(799, Disponible())
         Assert.AreEqual(4, Valor("Select No_Vales From Tbl_ValesGasolina Where FolioRecibo=1 And Subfolio=0"))
 
         Respuesta = DialogResult.Yes
