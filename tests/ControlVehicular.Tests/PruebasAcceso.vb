@@ -30,6 +30,10 @@ Public Class PruebasAcceso
         ' Cerrar Sesion escribe el fin de la sesion antes de pedir otro acceso
         Clic(Principal, "MnuCerrarSesion_Click")
         Assert.IsInstanceOf(Of Date)(Valor("Select HoraFinal From Tbl_BitacoraMovimiento Where Usuario='ADMIN' And IdSesion=1"))
+        ' Las horas de la bitacora van con reloj de 24 horas: las de la tarde no se confunden con las de la manana
+        StringAssert.Contains("# 15:30:00 #", Bitacora_Movimiento("ADMIN", 2, #12/17/2026#, #3:30:00 PM#))
+        StringAssert.Contains("# 15:30:00 #", Bitacora_Detalle("ADMIN", 2, #3:30:00 PM#, "Entro"))
+        StringAssert.Contains("# 15:30:00 #", Actualiza_Bitacora("ADMIN", 2, #3:30:00 PM#))
 
         ' Con permisos parciales solo sus opciones quedan habilitadas
         HabilitaOpciones(Principal, ",0,00,000,")
