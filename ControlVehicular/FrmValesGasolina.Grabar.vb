@@ -143,7 +143,7 @@ Partial Public Class FrmValesGasolina
         ' i starts at 0. The loop scans grid rows until folio (column 0) and subfolio (column 12)
         ' match the saved receipt, then selects that row; a receipt that failed to save is not
         ' there, and the scan stops at the last row.
-        While i > -1 And i < Me.BindingContext(GrdRecibos.DataSource, GrdRecibos.DataMember).Count
+        While i > -1 AndAlso i < Me.BindingContext(GrdRecibos.DataSource, GrdRecibos.DataMember).Count
             If GrdRecibos.Item(i, 0) = lnFolioRecibo And GrdRecibos.Item(i, 12) = lnSubfolio Then
                 GrdRecibos.CurrentRowIndex = i
                 i = -1
